@@ -169,7 +169,7 @@ Partial Public Class Browser
     ''' Unless pyOnOffFlag is 1, this only hides the list view. With pyOnOffFlag at 1 it toggles
     ''' cwOnOffFlag and redraws: 0 shows the pinyin-only page and 1 the full page.
     ''' </summary>
-    Private Sub tsbOnOffCW_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbOnOffCW_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbOnOffCW.Click
         lvwKJVCUVpy.Hide()
         If DBTier.pyOnOffFlag = 1 Then
             tsbOnOffPY.ToolTipText = "Hide PinYin"
@@ -252,7 +252,7 @@ Partial Public Class Browser
         End If
     End Sub
 
-    Private Sub txtCW_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtCW_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCW.KeyPress
         'sub: txtCW_KeyPress
         'purpose: collect user seeking  words in Verse
         Dim strCW As String
@@ -282,7 +282,7 @@ Partial Public Class Browser
     ''' Works the same as txtCW_KeyPress, so Enter in either box searches with the text of both
     ''' boxes.
     ''' </summary>
-    Private Sub txtPY_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtPY_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPY.KeyPress
         'purpose: collect user seeking  words in Verse
         Dim strCW As String
         foundList.Close()
@@ -315,7 +315,7 @@ Partial Public Class Browser
         foundList.Show()
 
     End Sub
-    Private Sub tsbSeekVerses_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbSeekVerses_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbSeekVerses.Click
         searchCW_PY()
     End Sub
 
@@ -324,7 +324,7 @@ Partial Public Class Browser
     ''' changes even when no chapter is entered. The page is redrawn only when ChapterNr has text,
     ''' by passing this button to selectButton.
     ''' </summary>
-    Private Sub btnCFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCFont_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCFont.Click
         If DBTier.cfontSimpFlag = 1 Then
             btnCFont.Text = "Simp"
             btnCFont.ForeColor = Color.DarkGoldenrod

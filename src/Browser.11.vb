@@ -340,7 +340,7 @@ Partial Public Class Browser
                 DirectCast(header_info(i + 2), HorizontalAlignment))
         Next i
     End Sub
-    Private Sub btnKJV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnKJV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKJV.Click
         KJVOnOffFlag = 1
         CUVOnOffFlag = 0
 
@@ -358,7 +358,7 @@ Partial Public Class Browser
         showKJV(inVerseIDmin, inVerseIDmax)
     End Sub
 
-    Private Sub btnCUV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnCUV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCUV.Click
         btnKJV_Click(sender, e)
         ' This must come after btnKJV_Click, because showKJV inside it resets CUVOnOffFlag to 0. A
         ' flag set any earlier would be overwritten.
@@ -548,7 +548,7 @@ Partial Public Class Browser
         End While
     End Sub
 
-    Private Sub tsbOnOffKJV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbOnOffKJV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbOnOffKJV.Click
         If KJVOnOffFlag = 0 Then
             KJVOnOffFlag = 1
             tsbOnOffKJV.BackColor = Color.MistyRose
@@ -579,7 +579,7 @@ Partial Public Class Browser
         showKJV(inVerseIDmin, inVerseIDmax)
     End Sub
 
-    Private Sub btnPY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPY.Click
         btnKJV_Click(sender, e)
         ' This comes after btnKJV_Click for the same reason: showKJV resets PaPYOnOffFlag to 0.
         PaPYOnOffFlag = 1

@@ -238,7 +238,7 @@ Partial Public Class Browser
 
     End Sub
 
-    Private Sub btnSpeak_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnSpeak_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSpeak.Click
 
         ' speakVerses is closed on every click, including the clicks refused below.
         speakVerses.Close()

@@ -40,7 +40,7 @@ Partial Public Class Browser
     ''' Shows one chapter of book 7, which has 21 chapters. The toolbar handlers below follow the
     ''' same steps and differ only in book number, chapter count and verse table.
     ''' </summary>
-    Public Sub TSButton7_Click(sender As Object, e As EventArgs)
+    Public Sub TSButton7_Click(sender As Object, e As EventArgs) Handles TSButton7.Click
         Dim aryMaxVrsNumbers() As String  'Used for Array
         ' If the text is not a number, or is below 1 (zero or negative), the handler does nothing.
         ' The label, the book, the verse range and the display all keep their previous values.
@@ -106,7 +106,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Book 8 has four chapters. Chapter 3 gives the range "8003000" to "8003018".
     ''' </summary>
-    Public Sub TSButton8_Click(sender As Object, e As EventArgs)
+    Public Sub TSButton8_Click(sender As Object, e As EventArgs) Handles TSButton8.Click
         Dim aryMaxVrsNumbers() As String  'Used for Array
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf CDbl(ChapterNr.Text) < 1 Then
@@ -132,7 +132,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Book 9 has 31 chapters. Chapter 14 gives "9014000" to "9014052".
     ''' </summary>
-    Public Sub TSButton9_Click(sender As Object, e As EventArgs)
+    Public Sub TSButton9_Click(sender As Object, e As EventArgs) Handles TSButton9.Click
         Dim aryMaxVrsNumbers() As String  'Used for Array
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf CDbl(ChapterNr.Text) < 1 Then
@@ -186,7 +186,7 @@ Partial Public Class Browser
     ''' Book 10 is the first two-digit book number, so its identifiers are eight characters against
     ''' seven for books 7 to 9. Chapter 12 gives "10012000" to "10012031".
     ''' </summary>
-    Public Sub TSButton10_Click(sender As Object, e As EventArgs)
+    Public Sub TSButton10_Click(sender As Object, e As EventArgs) Handles TSButton10.Click
         Dim aryMaxVrsNumbers() As String  'Used for Array
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf CDbl(ChapterNr.Text) < 1 Then
@@ -232,7 +232,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Book 11 has 22 chapters. Chapter 8 gives "11008000" to "11008066".
     ''' </summary>
-    Public Sub TSButton11_Click(sender As Object, e As EventArgs)
+    Public Sub TSButton11_Click(sender As Object, e As EventArgs) Handles TSButton11.Click
         Dim aryMaxVrsNumbers() As String  'Used for Array
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf CDbl(ChapterNr.Text) < 1 Then
@@ -276,7 +276,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Book 12 has 25 chapters. Chapter 4 gives "12004000" to "12004044".
     ''' </summary>
-    Public Sub TSButton12_Click(sender As Object, e As EventArgs)
+    Public Sub TSButton12_Click(sender As Object, e As EventArgs) Handles TSButton12.Click
         Dim aryMaxVrsNumbers() As String  'Used for Array
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf CDbl(ChapterNr.Text) < 1 Then
@@ -323,7 +323,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Book 13 has 29 chapters. Chapter 6 gives "13006000" to "13006081".
     ''' </summary>
-    Public Sub TSButton13_Click(sender As Object, e As EventArgs)
+    Public Sub TSButton13_Click(sender As Object, e As EventArgs) Handles TSButton13.Click
         Dim aryMaxVrsNumbers() As String  'Used for Array
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf CDbl(ChapterNr.Text) < 1 Then
@@ -352,7 +352,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Book 14 has 36 chapters. Chapter 27 gives "14027000" to "14027009".
     ''' </summary>
-    Public Sub TSButton14_Click(sender As Object, e As EventArgs)
+    Public Sub TSButton14_Click(sender As Object, e As EventArgs) Handles TSButton14.Click
         Dim aryMaxVrsNumbers() As String  'Used for Array
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf CDbl(ChapterNr.Text) < 1 Then
@@ -383,7 +383,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Book 15 has 10 chapters. Chapter 2 gives "15002000" to "15002070".
     ''' </summary>
-    Public Sub TSButton15_Click(sender As Object, e As EventArgs)
+    Public Sub TSButton15_Click(sender As Object, e As EventArgs) Handles TSButton15.Click
         Dim aryMaxVrsNumbers() As String  'Used for Array
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf CDbl(ChapterNr.Text) < 1 Then
@@ -407,7 +407,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Book 16 has 13 chapters. Chapter 7 gives "16007000" to "16007073".
     ''' </summary>
-    Public Sub TSButton16_Click(sender As Object, e As EventArgs)
+    Public Sub TSButton16_Click(sender As Object, e As EventArgs) Handles TSButton16.Click
         Dim aryMaxVrsNumbers() As String  'Used for Array
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf CDbl(ChapterNr.Text) < 1 Then
@@ -433,7 +433,7 @@ Partial Public Class Browser
     ''' Book 17 has 10 chapters. Chapter 10 is padded with one zero to "010", giving "17010000" to
     ''' "17010003".
     ''' </summary>
-    Public Sub TSButton17_Click(sender As Object, e As EventArgs)
+    Public Sub TSButton17_Click(sender As Object, e As EventArgs) Handles TSButton17.Click
         Dim aryMaxVrsNumbers() As String  'Used for Array
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf CDbl(ChapterNr.Text) < 1 Then
@@ -457,7 +457,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Book 18 has 42 chapters, the most in this group. Chapter 42 gives "18042000" to "18042017".
     ''' </summary>
-    Public Sub TSButton18_Click(sender As Object, e As EventArgs)
+    Public Sub TSButton18_Click(sender As Object, e As EventArgs) Handles TSButton18.Click
         Dim aryMaxVrsNumbers() As String  'Used for Array
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf CDbl(ChapterNr.Text) < 1 Then

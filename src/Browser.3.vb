@@ -22,7 +22,7 @@ Partial Public Class Browser
     Friend WithEvents TSButton30 As System.Windows.Forms.ToolStripButton
     Friend WithEvents TSButton26 As System.Windows.Forms.ToolStripButton
 
-    Public Sub TSButton19_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub TSButton19_Click(sender As System.Object, e As System.EventArgs) Handles TSButton19.Click
         Dim strVerseArray() As String
         ' Order matters. Non-numeric text must be rejected before the "< 1" comparison, which
         ' would otherwise fail to convert it. Rejected input does nothing: the label, DBTier and
@@ -229,7 +229,7 @@ Partial Public Class Browser
 
         End If
     End Sub
-    Public Sub TSButton20_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub TSButton20_Click(sender As System.Object, e As System.EventArgs) Handles TSButton20.Click
         Dim strVerseArray() As String
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf ChapterNr.Text < 1 Then
@@ -293,7 +293,7 @@ Partial Public Class Browser
 
         End If
     End Sub
-    Public Sub TSButton21_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub TSButton21_Click(sender As System.Object, e As System.EventArgs) Handles TSButton21.Click
         Dim strVerseArray() As String
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf ChapterNr.Text < 1 Then
@@ -337,7 +337,7 @@ Partial Public Class Browser
 
         End If
     End Sub
-    Public Sub TSButton22_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub TSButton22_Click(sender As System.Object, e As System.EventArgs) Handles TSButton22.Click
         Dim strVerseArray() As String
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf ChapterNr.Text < 1 Then
@@ -377,7 +377,7 @@ Partial Public Class Browser
 
         End If
     End Sub
-    Public Sub TSButton23_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub TSButton23_Click(sender As System.Object, e As System.EventArgs) Handles TSButton23.Click
         Dim strVerseArray() As String
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf ChapterNr.Text < 1 Then
@@ -475,7 +475,7 @@ Partial Public Class Browser
 
         End If
     End Sub
-    Public Sub TSButton24_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub TSButton24_Click(sender As System.Object, e As System.EventArgs) Handles TSButton24.Click
         Dim strVerseArray() As String
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf ChapterNr.Text < 1 Then
@@ -558,7 +558,7 @@ Partial Public Class Browser
 
         End If
     End Sub
-    Public Sub TSButton25_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub TSButton25_Click(sender As System.Object, e As System.EventArgs) Handles TSButton25.Click
         Dim strVerseArray() As String
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf ChapterNr.Text < 1 Then
@@ -595,7 +595,7 @@ Partial Public Class Browser
 
         End If
     End Sub
-    Public Sub TSButton26_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub TSButton26_Click(sender As System.Object, e As System.EventArgs) Handles TSButton26.Click
         Dim strVerseArray() As String
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf ChapterNr.Text < 1 Then
@@ -674,7 +674,7 @@ Partial Public Class Browser
 
         End If
     End Sub
-    Public Sub TSButton27_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub TSButton27_Click(sender As System.Object, e As System.EventArgs) Handles TSButton27.Click
         Dim strVerseArray() As String
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf ChapterNr.Text < 1 Then
@@ -717,7 +717,7 @@ Partial Public Class Browser
 
         End If
     End Sub
-    Public Sub TSButton28_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub TSButton28_Click(sender As System.Object, e As System.EventArgs) Handles TSButton28.Click
         Dim strVerseArray() As String
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf ChapterNr.Text < 1 Then
@@ -761,7 +761,7 @@ Partial Public Class Browser
 
         End If
     End Sub
-    Public Sub TSButton29_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub TSButton29_Click(sender As System.Object, e As System.EventArgs) Handles TSButton29.Click
         Dim strVerseArray() As String
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf ChapterNr.Text < 1 Then
@@ -795,7 +795,7 @@ Partial Public Class Browser
 
         End If
     End Sub
-    Public Sub TSButton30_Click(sender As System.Object, e As System.EventArgs)
+    Public Sub TSButton30_Click(sender As System.Object, e As System.EventArgs) Handles TSButton30.Click
         Dim strVerseArray() As String
         If Not IsNumeric(ChapterNr.Text) Then
         ElseIf ChapterNr.Text < 1 Then

@@ -20,7 +20,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Dictions ChapterNr click events
     ''' </summary>
-    Public Sub TSButton31_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton31_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton31.Click
 
 
         Dim arrChapNbr() As String
@@ -87,7 +87,7 @@ Partial Public Class Browser
     ''' Same steps as the handler above, for book 32 with 4 chapters. Chapter 2 gives "32002000" to
     ''' "32002010".
     ''' </summary>
-    Public Sub TSButton32_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton32_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton32.Click
         Dim arrChapNbr() As String
 
         If Not (IsNumeric(ChapterNr.Text)) Then
@@ -133,7 +133,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Same steps for book 33 with 7 chapters. Chapter 5 gives "33005000" to "33005015".
     ''' </summary>
-    Public Sub TSButton33_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton33_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton33.Click
 
         Dim arrChapNbr() As String
 
@@ -185,7 +185,7 @@ Partial Public Class Browser
     ''' Same steps for book 34 with 3 chapters. Chapter 3 gives "34003000" to "34003019"; a typed 4
     ''' resets to chapter 1, "34001000" to "34001015".
     ''' </summary>
-    Public Sub TSButton34_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton34_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton34.Click
 
         Dim arrChapNbr() As String
 
@@ -231,7 +231,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Same steps for book 35 with 3 chapters. Chapter 2 gives "35002000" to "35002020".
     ''' </summary>
-    Public Sub TSButton35_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton35_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton35.Click
         Dim arrChapNbr() As String
 
         If Not (IsNumeric(ChapterNr.Text)) Then
@@ -276,7 +276,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Same steps for book 36 with 3 chapters. Chapter 1 gives "36001000" to "36001018".
     ''' </summary>
-    Public Sub TSButton36_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton36_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton36.Click
 
         Dim arrChapNbr() As String
 
@@ -323,7 +323,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Same steps for book 37 with 2 chapters. Chapter 2 gives "37002000" to "37002023".
     ''' </summary>
-    Public Sub TSButton37_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton37_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton37.Click
         Dim arrChapNbr() As String
 
         If Not (IsNumeric(ChapterNr.Text)) Then
@@ -368,7 +368,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Same steps for book 38 with 14 chapters. Chapter 8 gives "38008000" to "38008023".
     ''' </summary>
-    Public Sub TSButton38_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton38_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton38.Click
         Dim arrChapNbr() As String
 
         If Not (IsNumeric(ChapterNr.Text)) Then
@@ -424,7 +424,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Same steps for book 39 with 4 chapters. Chapter 4 gives "39004000" to "39004006".
     ''' </summary>
-    Public Sub TSButton39_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton39_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton39.Click
 
         Dim arrChapNbr() As String
 
@@ -473,7 +473,7 @@ Partial Public Class Browser
     ''' Same steps for book 40 with 28 chapters. Chapter 26 gives "40026000" to "40026075"; a typed
     ''' 30 resets to chapter 1, "40001000" to "40001025".
     ''' </summary>
-    Public Sub TSButton40_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton40_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton40.Click
         Dim arrChapNbr() As String
 
         If Not (IsNumeric(ChapterNr.Text)) Then
@@ -543,7 +543,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Same steps for book 41 with 16 chapters. Chapter 14 gives "41014000" to "41014072".
     ''' </summary>
-    Public Sub TSButton41_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton41_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton41.Click
         Dim arrChapNbr() As String
 
         If Not (IsNumeric(ChapterNr.Text)) Then
@@ -601,7 +601,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Same steps for book 42 with 24 chapters. Chapter 1 gives "42001000" to "42001080".
     ''' </summary>
-    Public Sub TSButton42_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton42_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton42.Click
         Dim arrChapNbr() As String
 
         If Not (IsNumeric(ChapterNr.Text)) Then
@@ -668,7 +668,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Same steps for book 43 with 21 chapters. Chapter 6 gives "43006000" to "43006071".
     ''' </summary>
-    Public Sub TSButton43_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton43_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton43.Click
 
         Dim arrChapNbr() As String
 
@@ -733,7 +733,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Same steps for book 44 with 28 chapters. Chapter 7 gives "44007000" to "44007060".
     ''' </summary>
-    Public Sub TSButton44_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton44_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton44.Click
 
         Dim arrChapNbr() As String
 
@@ -805,7 +805,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' Same steps for book 45 with 16 chapters. Chapter 16 gives "45016000" to "45016027".
     ''' </summary>
-    Public Sub TSButton45_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub TSButton45_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton45.Click
         Dim arrChapNbr() As String
 
         If Not (IsNumeric(ChapterNr.Text)) Then

@@ -8,7 +8,7 @@ Partial Public Class Browser
     ''' chapter. Every handler below follows the same steps; only the book number, the chapter count
     ''' and the verse table differ.
     ''' </summary>
-    Public Sub TSButton46_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton46_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton46.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -80,7 +80,7 @@ Partial Public Class Browser
     ''' Book 47, 13 chapters, with the same steps as the book 46 handler. Example: chapter 11 gives
     ''' "47011000" to "47011033".
     ''' </summary>
-    Public Sub TSButton47_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton47_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton47.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -129,7 +129,7 @@ Partial Public Class Browser
     ''' Book 48, 6 chapters, with the same steps as the book 46 handler. Example: chapter 4 gives
     ''' "48004000" to "48004031".
     ''' </summary>
-    Public Sub TSButton48_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton48_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton48.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -172,7 +172,7 @@ Partial Public Class Browser
     ''' Book 49, 6 chapters, with the same steps as the book 46 handler. Example: chapter 5 gives
     ''' "49005000" to "49005033".
     ''' </summary>
-    Public Sub TSButton49_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton49_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton49.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -214,7 +214,7 @@ Partial Public Class Browser
     ''' Book 50, 4 chapters, with the same steps as the book 46 handler. Example: chapter 1 gives
     ''' "50001000" to "50001030".
     ''' </summary>
-    Public Sub TSButton50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton50_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton50.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -254,7 +254,7 @@ Partial Public Class Browser
     ''' Book 51, 4 chapters, with the same steps as the book 46 handler. Example: chapter 3 gives
     ''' "51003000" to "51003025".
     ''' </summary>
-    Public Sub TSButton51_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton51_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton51.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -294,7 +294,7 @@ Partial Public Class Browser
     ''' Book 52, 5 chapters, with the same steps as the book 46 handler. Example: chapter 5 gives
     ''' "52005000" to "52005028".
     ''' </summary>
-    Public Sub TSButton52_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton52_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton52.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -335,7 +335,7 @@ Partial Public Class Browser
     ''' Book 53, 3 chapters, with the same steps as the book 46 handler. Example: chapter 2 gives
     ''' "53002000" to "53002017".
     ''' </summary>
-    Public Sub TSButton53_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton53_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton53.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -374,7 +374,7 @@ Partial Public Class Browser
     ''' Book 54, 6 chapters, with the same steps as the book 46 handler. Example: chapter 6 gives
     ''' "54006000" to "54006021".
     ''' </summary>
-    Public Sub TSButton54_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton54_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton54.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -416,7 +416,7 @@ Partial Public Class Browser
     ''' Book 55, 4 chapters, with the same steps as the book 46 handler. Example: chapter 2 gives
     ''' "55002000" to "55002026".
     ''' </summary>
-    Public Sub TSButton55_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton55_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton55.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -457,7 +457,7 @@ Partial Public Class Browser
     ''' Book 56, 3 chapters, with the same steps as the book 46 handler. Example: chapter 1 gives
     ''' "56001000" to "56001016".
     ''' </summary>
-    Public Sub TSButton56_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton56_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton56.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -496,7 +496,7 @@ Partial Public Class Browser
     ''' Book 57 has a single chapter, so any number above 1 falls back to chapter 1. The range is
     ''' then always "57001000" to "57001025".
     ''' </summary>
-    Public Sub TSButton57_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton57_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton57.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -533,7 +533,7 @@ Partial Public Class Browser
     ''' Book 58, 13 chapters, with the same steps as the book 46 handler. Example: chapter 11 gives
     ''' "58011000" to "58011040".
     ''' </summary>
-    Public Sub TSButton58_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton58_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton58.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -582,7 +582,7 @@ Partial Public Class Browser
     ''' Book 59, 5 chapters, with the same steps as the book 46 handler. Example: chapter 1 gives
     ''' "59001000" to "59001027".
     ''' </summary>
-    Public Sub TSButton59_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton59_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton59.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -623,7 +623,7 @@ Partial Public Class Browser
     ''' Book 60, 5 chapters, with the same steps as the book 46 handler. Example: chapter 3 gives
     ''' "60003000" to "60003022".
     ''' </summary>
-    Public Sub TSButton60_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton60_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton60.Click
 
         Dim dictTotalChapterNr() As String
 
@@ -665,7 +665,7 @@ Partial Public Class Browser
     ''' Book 61, 3 chapters, with the same steps as the book 46 handler. Example: chapter 2 gives
     ''' "61002000" to "61002022".
     ''' </summary>
-    Public Sub TSButton61_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton61_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton61.Click
 
         Dim dictTotalChapterNr() As String
 

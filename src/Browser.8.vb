@@ -16,7 +16,7 @@ Partial Public Class Browser
     Friend WithEvents lvwKJVCUVpy As System.Windows.Forms.ListView
 
     '*********************************************************************
-    Private Sub ChapterNr_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub ChapterNr_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles ChapterNr.KeyPress
         ' Only the Enter key commits the typed chapter. Other keys go into the text box as normal.
         If e.KeyChar = Chr(Keys.Return) Then
             ' An empty box is ignored so that no chapter lookup runs on "".
@@ -165,7 +165,7 @@ Partial Public Class Browser
         End If
 
     End Sub
-    Private Sub tsbFirst_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbFirst_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbFirst.Click
         ' Jumping to chapter 1 keeps the current book. The box and the shared state are set
         ' together so they agree.
         DBTier.strChapterNr = 1
@@ -173,7 +173,7 @@ Partial Public Class Browser
         selectButton(sender, e)
     End Sub
 
-    Private Sub tsbPrevious_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbPrevious_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbPrevious.Click
         ' The text is converted to a number, so "5" becomes 4. Empty or non-numeric text throws
         ' InvalidCastException.
         ChapterNr.Text = ChapterNr.Text - 1
@@ -188,7 +188,7 @@ Partial Public Class Browser
         selectButton(sender, e)
     End Sub
 
-    Private Sub tsbNext_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbNext_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbNext.Click
         ' With Option Strict Off, the text is converted to a number before adding, so "5" becomes
         ' 6; empty or non-numeric text throws InvalidCastException.
         ChapterNr.Text = ChapterNr.Text + 1
@@ -204,13 +204,13 @@ Partial Public Class Browser
         selectButton(sender, e)
     End Sub
 
-    Private Sub tsbLast_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbLast_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbLast.Click
         ' The last chapter comes from the current book's count in DBTier.totalChapNbr.
         DBTier.strChapterNr = DBTier.totalChapNbr
         ChapterNr.Text = DBTier.totalChapNbr
         selectButton(sender, e)
     End Sub
-    Private Sub tsbManageBM_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbManageBM_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbManageBM.Click
         ' Show does not block, so the toolbar is rebuilt right away, not after the bookmark window
         ' closes.
         BookMarks.Show()
@@ -291,17 +291,17 @@ Partial Public Class Browser
 
     End Function
     '********************************************************************************
-    Private Sub tsbHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbHelp.Click
         ' The verse list is hidden so the help page can be seen in the browser control.
         lvwKJVCUVpy.Hide()
         Me.WebBrowser1.Url = New System.Uri(DBTier.helpPath)
     End Sub
 
-    Private Sub tsbUpgrade_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbUpgrade_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbUpgrade.Click
         lvwKJVCUVpy.Hide()
         Me.WebBrowser1.Url = New System.Uri("http://www.scripturereader.example/KJVpyTTSBible/index.htm")
     End Sub
-    Private Sub tsbGospel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbGospel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbContactUs.Click
         ' FileName is replaced below, so the shell opens the mailto link with whatever mail
         ' handler is registered, not necessarily Outlook.
         Dim startInfo As New System.Diagnostics.ProcessStartInfo("Outlook.exe")
@@ -309,15 +309,15 @@ Partial Public Class Browser
         System.Diagnostics.Process.Start(startInfo)
 
     End Sub
-    Private Sub tsbSingAlong_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbSingAlong_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbSingAlong.Click
         lvwKJVCUVpy.Hide()
         WebBrowser1.Url = New System.Uri("http://www.scripturereader.example/SingAlongWeb/index.htm")
     End Sub
-    Private Sub tsbSelroRex_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub tsbSelroRex_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbSelroRex.Click
         lvwKJVCUVpy.Hide()
         Me.WebBrowser1.Url = New System.Uri("http://www.scripturereader.example")
     End Sub
-    Private Sub Browser_Disposed(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub Browser_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
         ' The position, script flag and speech engine are written when the form is disposed, so
         ' the next start can restore them.
         Dim inBookNr As String = DBTier.strBookNr
@@ -326,7 +326,7 @@ Partial Public Class Browser
         Dim inBCVid As String = inBookNr & inChapNr
         saveParams(DBTier.cfontSimpFlag, inBCVid, DBTier.SpkEngineStr)
     End Sub
-    Private Sub tsbOnOffPY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tsbOnOffPY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbOnOffPY.Click
         lvwKJVCUVpy.Hide()
 
         ' The pinyin toggle only takes effect when cwOnOffFlag is 1. Otherwise the list is hidden

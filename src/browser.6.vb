@@ -22,7 +22,7 @@ Partial Public Class Browser
     ''' Shows a chapter of book 62. For chapter 3 it builds the verse range "62003000" to "62003024"
     ''' and then shows it. Non-numeric chapter text does nothing at all.
     ''' </summary>
-    Public Sub TSButton62_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton62_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton62.Click
         Dim BookChap() As String
 
         'If book is selected
@@ -83,7 +83,7 @@ Partial Public Class Browser
     ''' Same steps as book 62 for a one-chapter book. Any chapter above 1 is reset to 1, giving
     ''' "63001000" to "63001013".
     ''' </summary>
-    Public Sub TSButton63_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton63_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton63.Click
         Dim BookChap() As String
 
         'If book is selected
@@ -129,7 +129,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' One-chapter book. Chapter 1 gives "64001000" to "64001015".
     ''' </summary>
-    Public Sub TSButton64_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton64_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton64.Click
         Dim BookChap() As String
 
         'If book is selected
@@ -175,7 +175,7 @@ Partial Public Class Browser
     ''' <summary>
     ''' One-chapter book. Chapter 1 gives "65001000" to "65001025".
     ''' </summary>
-    Public Sub TSButton65_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton65_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton65.Click
         Dim BookChap() As String
 
         'If book is selected
@@ -221,7 +221,7 @@ Partial Public Class Browser
     ''' Same steps as book 62, with 22 chapters. For example, chapter 15 gives "66015000" to
     ''' "66015008".
     ''' </summary>
-    Public Sub TSButton66_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Public Sub TSButton66_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TSButton66.Click
         Dim BookChap() As String
 
         'If book is selected
