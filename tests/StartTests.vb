@@ -1,0 +1,161 @@
+Imports System.IO
+
+''' <summary>
+''' The main window: start, chapters, views, search, settings and the tool buttons.
+''' </summary>
+Public Class StartTests
+    <Fact>
+    Public Sub TheMainWindowShowsTheBookButtonsAndTheChapterBox()
+        StartProgram()
+        Run(Sub()
+                Dim books As Integer = 0
+                For Each strip As ToolStrip In New ToolStrip() {Forms.Browser.ToolStrip4, Forms.Browser.ToolStrip5, Forms.Browser.ToolStrip6, Forms.Browser.ToolStrip7, Forms.Browser.ToolStrip8, Forms.Browser.ToolStrip9}
+                    books += strip.Items.Cast(Of ToolStripItem)().Count(Function(item) item.Name.StartsWith("TSButton"))
+                Next
+                Assert.Equal(66, books)
+                Assert.True(Forms.Browser.ChapterNr.Visible)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheStartShowsTheSavedChapterOrGenesisOne()
+        StartProgram()
+        Run(Sub()
+                Assert.Equal("Genesis", Forms.Browser.lblBook.Text)
+                Assert.Equal("1", Forms.Browser.ChapterNr.Text)
+                Assert.Equal(5, Rows(Forms.Browser.lvwKJVCUVpy).Where(Function(r) r.StartsWith("   ")).Count())
+            End Sub)
+        StartProgram("43003")
+        Run(Sub()
+                Assert.Equal("John", Forms.Browser.lblBook.Text)
+                Assert.Equal("3", Forms.Browser.ChapterNr.Text)
+                Assert.StartsWith("   1|For God so loved the world", Rows(Forms.Browser.lvwKJVCUVpy)(0))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingTheMainWindowSavesWhatTheNextStartRestores()
+        StartProgram("19023")
+        Run(Sub()
+                Forms.Browser.btnCFont.PerformClick()
+                Forms.Browser.Close()
+            End Sub)
+        Dim saved As String = File.ReadAllText(InFolder("InitParams.xml"))
+        Assert.Contains("<LastStudy>19023</LastStudy>", saved)
+        Assert.Contains("<isSimplifiedC>1</isSimplifiedC>", saved)
+        Run(Sub() Forms.Browser.Show())
+        Run(Sub()
+                Assert.Equal("Psalm", Forms.Browser.lblBook.Text)
+                Assert.Equal("Trad", Forms.Browser.btnCFont.Text)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ABookButtonShowsTheTypedChapterAndIgnoresWhatIsNoChapter()
+        StartProgram()
+        Run(Sub()
+                Dim browser = Forms.Browser
+                browser.ChapterNr.Text = "2"
+                browser.TSButton19.PerformClick()
+                Assert.Equal(("Psalm", "19002000", "19002012"), (browser.lblBook.Text, DBTier.inVerseIDmin, DBTier.inVerseIDmax))
+                browser.ChapterNr.Text = "999"
+                browser.TSButton1.PerformClick()
+                Assert.Equal(("Genesis", "1", "1001031"), (browser.lblBook.Text, browser.ChapterNr.Text, DBTier.inVerseIDmax))
+                For Each notAChapter As String In New String() {"x", "0"}
+                    browser.ChapterNr.Text = notAChapter
+                    browser.TSButton43.PerformClick()
+                    Assert.Equal(("Genesis", "1001031"), (browser.lblBook.Text, DBTier.inVerseIDmax))
+                Next
+                browser.ChapterNr.Text = "3"
+                Press(browser.ChapterNr, ChrW(13))
+                Assert.Equal("1003024", DBTier.inVerseIDmax)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FirstPrevNextAndLastStayInsideTheBook()
+        StartProgram("6002")
+        Run(Sub()
+                Dim browser = Forms.Browser
+                browser.tsbPrevious.PerformClick()
+                browser.tsbPrevious.PerformClick()
+                Assert.Equal(("1", "6001018"), (browser.ChapterNr.Text, DBTier.inVerseIDmax))
+                browser.tsbLast.PerformClick()
+                browser.tsbNext.PerformClick()
+                Assert.Equal(("24", "6024033"), (browser.ChapterNr.Text, DBTier.inVerseIDmax))
+                browser.tsbFirst.PerformClick()
+                browser.tsbNext.PerformClick()
+                Assert.Equal(("2", "6002024"), (browser.ChapterNr.Text, DBTier.inVerseIDmax))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheTogglesWriteThePinyinAndChinesePages()
+        StartProgram()
+        Run(Sub()
+                Dim browser = Forms.Browser
+                browser.tsbOnOffKJV.PerformClick()
+                Dim both As String = File.ReadAllText(InFolder("neargod.net")).Replace(vbCrLf, "")
+                Assert.Contains("<img src='3.gif'><br>qi</font>", both)
+                Assert.Contains("&#36215;", both)
+                Assert.False(browser.lvwKJVCUVpy.Visible)
+
+                browser.tsbOnOffCW.PerformClick()
+                Dim pinyinOnly As String = File.ReadAllText(InFolder("selrorex.net"))
+                Assert.Contains("qi", pinyinOnly)
+                Assert.DoesNotContain("&#36215;", pinyinOnly)
+
+                browser.tsbOnOffCW.PerformClick()
+                browser.tsbOnOffPY.PerformClick()
+                Dim chineseOnly As String = File.ReadAllText(InFolder("selrorex.htm"))
+                Assert.Contains("&#36215;", chineseOnly)
+                Assert.DoesNotContain(".gif", chineseOnly)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheListButtonsShowKjvBesideCuvOrPinyin()
+        StartProgram()
+        Run(Sub()
+                Dim browser = Forms.Browser
+                browser.btnCUV.PerformClick()
+                Assert.StartsWith("   1|In the beginning God created|起初，神創造天地。", Rows(browser.lvwKJVCUVpy)(0).Replace(" the heaven and the earth.", ""))
+                browser.btnCFont.PerformClick()
+                Assert.Contains("起初，神创造天地。", Rows(browser.lvwKJVCUVpy)(0))
+                browser.btnPY.PerformClick()
+                Assert.Equal("   1|In the beginning God created the heaven and the earth.|qi3 chu1 , shen2 chuang4 zao4 tian1 di4 . ", Rows(browser.lvwKJVCUVpy)(0))
+                browser.btnKJV.PerformClick()
+                Assert.Equal("   1|In the beginning God created the heaven and the earth.", Rows(browser.lvwKJVCUVpy)(0))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ASearchOpensTheResultsAndADoubleClickShowsTheChapter()
+        StartProgram()
+        Run(Sub()
+                Dim browser = Forms.Browser
+                browser.txtPY.Text = "loved"
+                Press(browser.txtPY, ChrW(13))
+                Assert.True(Forms.foundList.Visible)
+                Assert.Equal("John|3|16|For God so loved the world, that he gave his only begotten Son, that whosoever believeth in him should not perish, but have everlasting life.", Rows(Forms.foundList.lvwFoundVerses).Single())
+                Forms.foundList.lvwFoundVerses.Items(0).Selected = True
+                Forms.foundList.lvwFoundVerses.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.foundList.lvwFoundVerses, New Object() {EventArgs.Empty})
+                Assert.Equal(("John", "3", "43003036"), (browser.lblBook.Text, browser.ChapterNr.Text, DBTier.inVerseIDmax))
+
+                browser.txtPY.Text = "earth"
+                browser.tsbSeekVerses.PerformClick()
+                Assert.Equal(2, Forms.foundList.lvwFoundVerses.Items.Count)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HelpAndWebSitesOpenTheirPages()
+        StartProgram()
+        Run(Sub()
+                Forms.Browser.tsbHelp.PerformClick()
+                Assert.False(Forms.Browser.lvwKJVCUVpy.Visible)
+                Forms.Browser.tsbManage.PerformClick()
+                Assert.True(Forms.Sites.Visible)
+            End Sub)
+    End Sub
+End Class
