@@ -32,7 +32,7 @@ Partial Public Class Browser
 
         AddToolStripButtons()
 
-        If Len(lastStudy) < 4 Then lastStudy = "1001"
+        If lastStudy = "" Then lastStudy = "1001"
         DBTier.strBookNr = Mid(lastStudy, 1, Len(lastStudy) - 3)
         ChapterNr.Text = CInt(Mid(lastStudy, Len(lastStudy) - 2))
         DBTier.strChapterNr = ChapterNr.Text
