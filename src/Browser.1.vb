@@ -31,6 +31,10 @@ Partial Public Class Browser
         btnPY.Enabled = True
 
         AddToolStripButtons()
+        ' Mono lays an empty ToolStripTextBox out with no width: the search boxes keep their designed one.
+        txtPY.AutoSize = False
+        txtPY.TextBox.MinimumSize = txtPY.Size
+        txtCW.TextBox.MinimumSize = txtCW.Size
 
         If lastStudy = "" Then lastStudy = "1001"
         DBTier.strBookNr = Mid(lastStudy, 1, Len(lastStudy) - 3)

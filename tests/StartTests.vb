@@ -18,6 +18,12 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub TheSearchBoxesHaveTheirWidthToBeTypedIn()
+        StartProgram()
+        Run(Sub() Assert.Equal((125, 125), (Forms.Browser.txtPY.Bounds.Width, Forms.Browser.txtCW.Bounds.Width)))
+    End Sub
+
+    <Fact>
     Public Sub TheStartShowsTheSavedChapterOrGenesisOne()
         StartProgram()
         Run(Sub()
