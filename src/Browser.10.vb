@@ -50,9 +50,9 @@ Partial Public Class Browser
         Dim e10000, s20 As String
         Dim myunicodeStr As String
         Dim enc As Encoding = System.Text.Encoding.Unicode
-        ' Errors do not leave this sub. Each failing statement is skipped and execution goes on
-        ' with the next one.
-        On Error Resume Next
+        ' A failing statement ends the page: the file and the connection are closed, the error is
+        ' shown and the browser keeps the page it had.
+        On Error GoTo PageFailed
         e10000 = ""
         c_Font = " "
         Dim vcount As Integer = 0
@@ -162,6 +162,11 @@ Partial Public Class Browser
         connection.Close()
         ' The browser is pointed at the file only after FileClose, so it loads the finished page.
         WebBrowser1.Url = New System.Uri(shtmFileName)
+        Exit Sub
+PageFailed:
+        FileClose(1)
+        connection.Close()
+        MsgBox(Err.Description)
     End Sub
 
 

@@ -296,6 +296,7 @@ Partial Public Class Browser
 
                 End If
                 ghstrMeas.Dispose()
+                strCWfont.Dispose()
 
                 pos1 = InStr(pos1 + 1, kjvray, keyText, CompareMethod.Text)
 
@@ -310,6 +311,7 @@ Partial Public Class Browser
                 ListViewMakeRow(Me.lvwKJVCUVpy, cuvtitle, kjvray)
             End If
         End While
+        oleCN.Close()
     End Sub
 
     Private Sub ListViewMakeRow(ByVal lvw As ListView, _
@@ -490,6 +492,7 @@ Partial Public Class Browser
 
                 End If
                 ghstrMeas.Dispose()
+                strCWfont.Dispose()
 
                 pos1 = InStr(pos1 + 1, kjvline, keyText, CompareMethod.Text)
 
@@ -546,6 +549,7 @@ Partial Public Class Browser
                 Next rown
             End If
         End While
+        oleCN.Close()
     End Sub
 
     Private Sub tsbOnOffKJV_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbOnOffKJV.Click

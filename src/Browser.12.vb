@@ -132,6 +132,7 @@ Partial Public Class Browser
                 End If
 
                 h.Dispose()
+                f.Dispose()
                 mySplit = InStr(mySplit + 1, PYCaption, strV, CompareMethod.Text)
             Loop
 
@@ -181,6 +182,7 @@ Partial Public Class Browser
                 End If
 
                 h.Dispose()
+                f.Dispose()
                 mySplit = InStr(mySplit + 1, KJVCaption, strV, CompareMethod.Text)
             Loop
 
@@ -235,6 +237,7 @@ Partial Public Class Browser
             End If
 
         End While
+        conn.Close()
 
     End Sub
 

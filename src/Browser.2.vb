@@ -82,7 +82,7 @@ Partial Public Class Browser
             aryMaxVrsNumbers(17) = "013"
             aryMaxVrsNumbers(18) = "031"
             aryMaxVrsNumbers(19) = "030"
-            aryMaxVrsNumbers(20) = "047"
+            aryMaxVrsNumbers(20) = "048"
             aryMaxVrsNumbers(21) = "025"
             ' The padding below handles only one- or two-character text. It relies on the text
             ' being a plain whole number such as "5" or "12"; three-character text passes through
@@ -166,7 +166,7 @@ Partial Public Class Browser
             aryMaxVrsNumbers(22) = "023"
             aryMaxVrsNumbers(23) = "029"
             aryMaxVrsNumbers(24) = "022"
-            aryMaxVrsNumbers(25) = "043"
+            aryMaxVrsNumbers(25) = "044"
             aryMaxVrsNumbers(26) = "025"
             aryMaxVrsNumbers(27) = "012"
             aryMaxVrsNumbers(28) = "025"
@@ -198,7 +198,7 @@ Partial Public Class Browser
             ReDim Preserve aryMaxVrsNumbers(totalChapNbr)
             aryMaxVrsNumbers(1) = "027"
             aryMaxVrsNumbers(2) = "032"
-            aryMaxVrsNumbers(3) = "038"
+            aryMaxVrsNumbers(3) = "039"
             aryMaxVrsNumbers(4) = "012"
             aryMaxVrsNumbers(5) = "025"
             aryMaxVrsNumbers(6) = "023"
@@ -334,11 +334,11 @@ Partial Public Class Browser
                 ChapterNr.Text = "1" : strChapterNr = 1 : End If
             ReDim Preserve aryMaxVrsNumbers(totalChapNbr)
             ' Entries are packed five per line, 29 in all, matching totalChapNbr.
-            aryMaxVrsNumbers(1) = "054" : aryMaxVrsNumbers(2) = "055" : aryMaxVrsNumbers(3) = "024" : aryMaxVrsNumbers(4) = "042" : aryMaxVrsNumbers(5) = "026"
+            aryMaxVrsNumbers(1) = "054" : aryMaxVrsNumbers(2) = "055" : aryMaxVrsNumbers(3) = "024" : aryMaxVrsNumbers(4) = "043" : aryMaxVrsNumbers(5) = "026"
             aryMaxVrsNumbers(6) = "081" : aryMaxVrsNumbers(7) = "040" : aryMaxVrsNumbers(8) = "040" : aryMaxVrsNumbers(9) = "044" : aryMaxVrsNumbers(10) = "014"
             aryMaxVrsNumbers(11) = "047" : aryMaxVrsNumbers(12) = "040" : aryMaxVrsNumbers(13) = "014" : aryMaxVrsNumbers(14) = "017" : aryMaxVrsNumbers(15) = "029"
-            aryMaxVrsNumbers(16) = "041" : aryMaxVrsNumbers(17) = "027" : aryMaxVrsNumbers(18) = "017" : aryMaxVrsNumbers(19) = "019" : aryMaxVrsNumbers(20) = "008"
-            aryMaxVrsNumbers(21) = "031" : aryMaxVrsNumbers(22) = "018" : aryMaxVrsNumbers(23) = "032" : aryMaxVrsNumbers(24) = "031" : aryMaxVrsNumbers(25) = "031"
+            aryMaxVrsNumbers(16) = "043" : aryMaxVrsNumbers(17) = "027" : aryMaxVrsNumbers(18) = "017" : aryMaxVrsNumbers(19) = "019" : aryMaxVrsNumbers(20) = "008"
+            aryMaxVrsNumbers(21) = "031" : aryMaxVrsNumbers(22) = "019" : aryMaxVrsNumbers(23) = "032" : aryMaxVrsNumbers(24) = "031" : aryMaxVrsNumbers(25) = "031"
             aryMaxVrsNumbers(26) = "032" : aryMaxVrsNumbers(27) = "034" : aryMaxVrsNumbers(28) = "021" : aryMaxVrsNumbers(29) = "030"
             strChapterNr = ChapterNr.Text
             If Len(strChapterNr) = 1 Then strChapterNr = "00" & strChapterNr
@@ -368,7 +368,7 @@ Partial Public Class Browser
             aryMaxVrsNumbers(11) = "023" : aryMaxVrsNumbers(12) = "016" : aryMaxVrsNumbers(13) = "022" : aryMaxVrsNumbers(14) = "015" : aryMaxVrsNumbers(15) = "019"
             aryMaxVrsNumbers(16) = "014" : aryMaxVrsNumbers(17) = "019" : aryMaxVrsNumbers(18) = "034" : aryMaxVrsNumbers(19) = "011" : aryMaxVrsNumbers(20) = "037"
             aryMaxVrsNumbers(21) = "020" : aryMaxVrsNumbers(22) = "012" : aryMaxVrsNumbers(23) = "021" : aryMaxVrsNumbers(24) = "027" : aryMaxVrsNumbers(25) = "028"
-            aryMaxVrsNumbers(26) = "023" : aryMaxVrsNumbers(27) = "009" : aryMaxVrsNumbers(28) = "027" : aryMaxVrsNumbers(29) = "036" : aryMaxVrsNumbers(30) = "026"
+            aryMaxVrsNumbers(26) = "023" : aryMaxVrsNumbers(27) = "009" : aryMaxVrsNumbers(28) = "027" : aryMaxVrsNumbers(29) = "036" : aryMaxVrsNumbers(30) = "027"
             aryMaxVrsNumbers(31) = "021" : aryMaxVrsNumbers(32) = "033" : aryMaxVrsNumbers(33) = "025" : aryMaxVrsNumbers(34) = "033" : aryMaxVrsNumbers(35) = "027"
             aryMaxVrsNumbers(36) = "023"
             strChapterNr = ChapterNr.Text
@@ -419,7 +419,7 @@ Partial Public Class Browser
             ReDim Preserve aryMaxVrsNumbers(totalChapNbr)
             aryMaxVrsNumbers(1) = "011" : aryMaxVrsNumbers(2) = "020" : aryMaxVrsNumbers(3) = "032" : aryMaxVrsNumbers(4) = "023" : aryMaxVrsNumbers(5) = "019"
             aryMaxVrsNumbers(6) = "019" : aryMaxVrsNumbers(7) = "073" : aryMaxVrsNumbers(8) = "018" : aryMaxVrsNumbers(9) = "038" : aryMaxVrsNumbers(10) = "039"
-            aryMaxVrsNumbers(11) = "036" : aryMaxVrsNumbers(12) = "046" : aryMaxVrsNumbers(13) = "031"
+            aryMaxVrsNumbers(11) = "036" : aryMaxVrsNumbers(12) = "047" : aryMaxVrsNumbers(13) = "031"
             strChapterNr = ChapterNr.Text
             If Len(strChapterNr) = 1 Then strChapterNr = "00" & strChapterNr
             If Len(strChapterNr) = 2 Then strChapterNr = "0" & strChapterNr
@@ -468,7 +468,7 @@ Partial Public Class Browser
                 ChapterNr.Text = "1" : strChapterNr = 1 : End If
             ReDim Preserve aryMaxVrsNumbers(totalChapNbr)
             ' Entries are packed nine per line, 42 in all, matching totalChapNbr.
-            aryMaxVrsNumbers(1) = "022" : aryMaxVrsNumbers(2) = "013" : aryMaxVrsNumbers(3) = "025" : aryMaxVrsNumbers(4) = "021" : aryMaxVrsNumbers(5) = "027" : aryMaxVrsNumbers(6) = "030" : aryMaxVrsNumbers(7) = "021" : aryMaxVrsNumbers(8) = "022" : aryMaxVrsNumbers(9) = "035"
+            aryMaxVrsNumbers(1) = "022" : aryMaxVrsNumbers(2) = "013" : aryMaxVrsNumbers(3) = "026" : aryMaxVrsNumbers(4) = "021" : aryMaxVrsNumbers(5) = "027" : aryMaxVrsNumbers(6) = "030" : aryMaxVrsNumbers(7) = "021" : aryMaxVrsNumbers(8) = "022" : aryMaxVrsNumbers(9) = "035"
             aryMaxVrsNumbers(10) = "022" : aryMaxVrsNumbers(11) = "020" : aryMaxVrsNumbers(12) = "025" : aryMaxVrsNumbers(13) = "028" : aryMaxVrsNumbers(14) = "022" : aryMaxVrsNumbers(15) = "035" : aryMaxVrsNumbers(16) = "022" : aryMaxVrsNumbers(17) = "016" : aryMaxVrsNumbers(18) = "021"
             aryMaxVrsNumbers(19) = "029" : aryMaxVrsNumbers(20) = "029" : aryMaxVrsNumbers(21) = "034" : aryMaxVrsNumbers(22) = "030" : aryMaxVrsNumbers(23) = "017" : aryMaxVrsNumbers(24) = "025" : aryMaxVrsNumbers(25) = "006" : aryMaxVrsNumbers(26) = "014" : aryMaxVrsNumbers(27) = "023"
             aryMaxVrsNumbers(28) = "028" : aryMaxVrsNumbers(29) = "025" : aryMaxVrsNumbers(30) = "031" : aryMaxVrsNumbers(31) = "040" : aryMaxVrsNumbers(32) = "022" : aryMaxVrsNumbers(33) = "033" : aryMaxVrsNumbers(34) = "037" : aryMaxVrsNumbers(35) = "016" : aryMaxVrsNumbers(36) = "033"

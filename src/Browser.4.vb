@@ -697,7 +697,7 @@ Partial Public Class Browser
         arrChapNbr(4) = "054"
         arrChapNbr(5) = "047"
         arrChapNbr(6) = "071"
-        arrChapNbr(7) = "052"
+        arrChapNbr(7) = "053"
         arrChapNbr(8) = "059"
         arrChapNbr(9) = "041"
         arrChapNbr(10) = "042"

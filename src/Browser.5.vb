@@ -276,7 +276,7 @@ Partial Public Class Browser
         End If
         ReDim Preserve dictTotalChapterNr(DBTier.totalChapNbr)
         dictTotalChapterNr(1) = "029"
-        dictTotalChapterNr(2) = "022"
+        dictTotalChapterNr(2) = "023"
         dictTotalChapterNr(3) = "025"
         dictTotalChapterNr(4) = "018"
         DBTier.strChapterNr = Me.ChapterNr.Text

@@ -60,9 +60,9 @@ Partial Public Class Browser
         Dim htmTable6A As String
         Dim htmTable1A As String
         Dim Encord As Encoding = System.Text.Encoding.Unicode
-        ' From here on, a statement that raises an error is skipped and the next one runs. The
-        ' method does not throw, and execution still reaches the file and connection close calls.
-        On Error Resume Next
+        ' A failing statement ends the page: the file and the connection are closed, the error is
+        ' shown and the browser keeps the page it had.
+        On Error GoTo PageFailed
         spaceStr = " "
         Dim html As String
         Dim kk As Integer = 0
@@ -182,11 +182,11 @@ Partial Public Class Browser
                         ' slot right, so the inserted comma sits at the same index as the 、 in the
                         ' text. Tokens "a b c" with 、 at position 2 become "a , b c".
                         numSpace = numSpace + 1
-                        ReDim Preserve PyArray00(numSpace)
+                        ReDim Preserve PyArray00(UBound(PyArray00) + 1)
 
                         numChar = numSpace
 
-                        For k = numSpace To ii + 1 Step -1
+                        For k = UBound(PyArray00) To ii + 1 Step -1
                             PyArray00(k) = PyArray00(k - 1)
                         Next
                         numSpace = numSpace - 1
@@ -287,9 +287,11 @@ Partial Public Class Browser
                 ' Measures the pinyin joined so far in Tahoma 9 on this form. Once it is wider
                 ' than 744 pixels, k is stepped back to the last token that fit.
                 textSize = objGraphic.MeasureString(whichChoice, fntVdo)
+                fntVdo.Dispose()
                 If textSize.Width > 744 Then
                     textSize.Width = textSize.Width
                     k = k - 1
+                    objGraphic.Dispose()
                     Exit For
                 End If
                 objGraphic.Dispose()
@@ -556,6 +558,11 @@ Partial Public Class Browser
         cnnr.Close()
         ' Runs after FileClose, so the browser reads the complete page.
         WebBrowser1.Url = New System.Uri(cnstrBaB)
+        Exit Sub
+PageFailed:
+        FileClose(1)
+        cnnr.Close()
+        MsgBox(Err.Description)
 
     End Sub
 

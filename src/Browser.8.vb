@@ -320,9 +320,10 @@ Partial Public Class Browser
     Private Sub Browser_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
         ' The position, script flag and speech engine are written when the form is disposed, so
         ' the next start can restore them.
-        Dim inBookNr As String = DBTier.strBookNr
-        Dim inChapNr As String = DBTier.strChapterNr
-        ' Book and chapter are joined with no separator, so book "3" and chapter "5" give "35".
+        ' Both are taken from inVerseIDmin, the chapter shown: book "3" and chapter "005" give
+        ' "3005". strChapterNr may be unpadded at this point, e.g. after a bookmark is picked.
+        Dim inBookNr As String = Mid(DBTier.inVerseIDmin, 1, Len(DBTier.inVerseIDmin) - 6)
+        Dim inChapNr As String = Mid(DBTier.inVerseIDmin, Len(DBTier.inVerseIDmin) - 5, 3)
         Dim inBCVid As String = inBookNr & inChapNr
         saveParams(DBTier.cfontSimpFlag, inBCVid, DBTier.SpkEngineStr)
     End Sub

@@ -39,9 +39,9 @@ Partial Public Class Browser
         Dim VCount As Int32, CountVerseOnePs As Int32
         Dim TextCode As Encoding = Encoding.Unicode
 
-        ' From here on any runtime error moves on to the next statement, so a failed step still
-        ' lets the rest of the page be written.
-        On Error Resume Next
+        ' A failing statement ends the page: the file and the connection are closed, the error is
+        ' shown and the browser keeps the page it had.
+        On Error GoTo PageFailed
         ' Pinyin in VersePY is split on single spaces, giving one token per Chinese character or
         ' punctuation mark.
         AQSearchStr = " "
@@ -163,9 +163,9 @@ Partial Public Class Browser
 
                     Else
                         iCrMx = iCrMx + 1
-                        ReDim Preserve AQMi(iCrMx)
+                        ReDim Preserve AQMi(UBound(AQMi) + 1)
                         iCrMxB = iCrMx
-                        For i = iCrMx To iI + 1 Step -1
+                        For i = UBound(AQMi) To iI + 1 Step -1
                             AQMi(i) = AQMi(i - 1)
                         Next i
                         iCrMx = iCrMx - 1
@@ -254,11 +254,13 @@ Partial Public Class Browser
                 size = New SizeF
                 f = New Font("Tahoma", 9)
                 size = g.MeasureString(strPre, f)
+                f.Dispose()
 
                 If size.Width > 744 Then
                     size.Width = size.Width
 
                     i = i - 1
+                    g.Dispose()
                     Exit For
                 End If
                 g.Dispose()
@@ -360,13 +362,14 @@ Partial Public Class Browser
                 strPresa = strScriptBb
                 PrintLine(1, strPresa)
 
-                PrintLine(1, strScriptQa)
+                ' The first row's table is closed; each further row is a table of its own.
+                PrintLine(1, strScriptGc)
                 ' Three or more rows' worth (iLen of 52 or more) goes through the loop. Between 26
                 ' and 51, the Else branch writes one more row.
                 If TarCrS > 1 Then
                     For iTar = 1 To TarCrS - 1
                         PrintLine(1, strScriptQa)
-                        PrintLine(1, strPreC)
+                        PrintLine(1, strPreC + strPyls)
                         ' Row iTar covers indexes 26*iTar to 26*iTar + 25. Example: iTar = 1
                         ' covers 26 to 51.
                         For iI = CountVerseOnePs * iTar To CountVerseOnePs * (iTar + 1) - 1
@@ -409,6 +412,7 @@ Partial Public Class Browser
 
                         strPresa = strScriptBb
                         PrintLine(1, strPresa)
+                        PrintLine(1, strScriptGc)
 
                     Next
                     PrintLine(1, strScriptQa)
@@ -462,6 +466,7 @@ Partial Public Class Browser
 
                 Else
 
+                    PrintLine(1, strScriptQa)
                     strPresa = strPreC + strPyls
                     PrintLine(1, strPresa)
 
@@ -534,6 +539,11 @@ Partial Public Class Browser
         ' The page is opened from its local path. Relative image names such as "4.gif" resolve
         ' against the folder in tempPathString.
         WebBrowser1.Url = New Uri(txtFilename)
+        Exit Sub
+PageFailed:
+        FileClose(1)
+        myConnection.Close()
+        MsgBox(Err.Description)
 
     End Sub
 

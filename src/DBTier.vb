@@ -114,14 +114,14 @@ Public Class DBTier
 
         With parmVerse
             .ParameterName = "Verse"
-            .OleDbType = OleDb.OleDbType.Integer
+            .OleDbType = OleDb.OleDbType.VarChar
             .Value = Verse
         End With
         dbcmdAddVerse.Parameters.Add(parmVerse)
 
         With parmVersePY
             .ParameterName = "VersePY"
-            .OleDbType = OleDb.OleDbType.Integer
+            .OleDbType = OleDb.OleDbType.VarChar
             .Value = VersePY
         End With
         dbcmdAddVerse.Parameters.Add(parmVersePY)
@@ -317,6 +317,7 @@ Public Class DBTier
 
             dbConnection.Close()
         Catch ex As Exception
+            dbConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub
@@ -363,6 +364,7 @@ Public Class DBTier
 
             dbConnection.Close()
         Catch ex As Exception
+            dbConnection.Close()
             MsgBox(ex.Message)
         End Try
     End Sub

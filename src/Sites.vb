@@ -152,7 +152,9 @@ Public Class Sites
     End Sub
 
     Private Sub lvwWebSites_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwWebSites.Click
-        ' Editing applies to the first selected row. SubItems(1) is the URL column.
+        ' Editing applies to the first selected row. SubItems(1) is the URL column. A click that
+        ' leaves no row selected changes nothing.
+        If lvwWebSites.SelectedItems.Count = 0 Then Exit Sub
         selIdx = lvwWebSites.SelectedItems(0).Index
         '   migrate text box.
         Dim webSite As String = lvwWebSites.SelectedItems(0).Text
@@ -167,8 +169,8 @@ Public Class Sites
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         If txtWebSite.Text = "" Or txtURL.Text = "" Then
             MsgBox("Please fill in the empty box!", MsgBoxStyle.OkOnly, "Add to Site")
-        Else
-            ' This changes only the list; nothing is written until Save.
+        ElseIf lvwWebSites.SelectedItems.Count > 0 Then
+            ' This changes only the selected row of the list; nothing is written until Save.
             lvwWebSites.SelectedItems(0).Text = txtWebSite.Text
             lvwWebSites.SelectedItems(0).SubItems(1).Text = txtURL.Text
         End If

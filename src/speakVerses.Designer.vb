@@ -136,7 +136,7 @@ Partial Class speakVerses
         '
         resources.ApplyResources(Me.hsPitch, "hsPitch")
         Me.hsPitch.LargeChange = 3
-        Me.hsPitch.Maximum = 10
+        Me.hsPitch.Maximum = 12
         Me.hsPitch.Name = "hsPitch"
         Me.hsPitch.Value = 4
         '
@@ -144,7 +144,7 @@ Partial Class speakVerses
         '
         resources.ApplyResources(Me.hsSpeed, "hsSpeed")
         Me.hsSpeed.LargeChange = 5
-        Me.hsSpeed.Maximum = 10
+        Me.hsSpeed.Maximum = 14
         Me.hsSpeed.Minimum = -10
         Me.hsSpeed.Name = "hsSpeed"
         Me.hsSpeed.Value = -2

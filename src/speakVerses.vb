@@ -15,8 +15,9 @@ Public Class speakVerses
     Private Sub speakVerses_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             m_voice = New VoiceHelper()
-            ' Speed runs from -10 to 10 and pitch from 0 to 10. A saved value outside that range
-            ' makes the setter throw, and the Catch below then shows the no-speech message.
+            ' The bars reach -10 to 10 for speed and 0 to 10 for pitch, as each stops at Maximum less
+            ' LargeChange plus 1. A value outside Minimum to Maximum makes the setter throw, and the
+            ' Catch below then shows the no-speech message.
             hsSpeed.Value = ttsSpeed
             hsPitch.Value = ttsPitch
 
@@ -146,7 +147,8 @@ Public Class speakVerses
             m_voice.Speed = hsSpeed.Value
             ' Voice, speed and pitch are applied again for every verse, so changes made before
             ' Play take effect.
-            m_voice.SetVoice(cboVoice.SelectedItem.ToString)
+            ' With no voice in the list, Text is empty and the engine's default voice speaks.
+            m_voice.SetVoice(cboVoice.Text)
             getVerse(versePlay)
             Dim txtToPlay, txtMod, txtSapied As String
             If cTTSEngineFlag = 1 Then
@@ -222,7 +224,9 @@ Public Class speakVerses
     End Sub
 
     Private Sub btnPause_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPause.Click
-        ' The button text shows the next action.
+        ' The button text shows the next action. Without a voice, as when Load could not create
+        ' one, there is nothing to pause.
+        If m_voice Is Nothing Then Exit Sub
         If pauseFlag = 0 Then
             pauseFlag = 1
             btnPause.Text = "Resume"
@@ -245,7 +249,8 @@ Public Class speakVerses
         txtFrom.Enabled = True
         hsSpeed.Enabled = True
         hsPitch.Enabled = True
-        m_voice.StopSpeaking()
+        ' m_voice stays Nothing when Load could not create it.
+        If m_voice IsNot Nothing Then m_voice.StopSpeaking()
     End Sub
 
 
@@ -342,8 +347,8 @@ Public Class speakVerses
             cTTSEngineFlag = 1
         Else : cTTSEngineFlag = 0
         End If
-        ' txtFrom.Text is converted to Integer implicitly here, so it must hold a number.
-        getVerse(txtFrom.Text)
+        ' Val reads an empty or non-numeric From box as 0, which matches no verse.
+        getVerse(Val(txtFrom.Text))
         m_voice.SetVoice(cboVoice.SelectedItem.ToString)
     End Sub
 

@@ -67,6 +67,16 @@ Public Class BookMarksTests
                 Forms.Sites.txtWebSite.Text = "Psalms"
                 Forms.Sites.txtURL.Text = "http://localhost/psalms.htm"
                 Forms.Sites.btnAddSite.PerformClick()
+                ' A click that leaves no row selected, then Update, change nothing.
+                Dim list As ListView = Forms.Sites.lvwWebSites
+                Dim click As MethodInfo = list.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
+                list.Items(0).Selected = True
+                click.Invoke(list, New Object() {EventArgs.Empty})
+                list.Items(0).Selected = False
+                click.Invoke(list, New Object() {EventArgs.Empty})
+                Forms.Sites.txtWebSite.Text = "Psalm"
+                Forms.Sites.btnUpdate.PerformClick()
+                Assert.Equal({"Psalms|http://localhost/psalms.htm"}, Rows(list))
             End Sub)
         Assert.Equal("Web site saved!", RunDismissing(Sub() Forms.Sites.btnOK.PerformClick()))
         Run(Sub()

@@ -31,6 +31,10 @@ Public Class SpeechTests
                 Assert.True(speak.Visible)
                 Assert.Equal({"Microsoft Chinese Mandarin (espeak-ng cmn)", "Microsoft English (espeak-ng en-us)"}, speak.cboVoice.Items.Cast(Of String)())
                 Assert.Equal(("1", "31", "Genesis 1"), (speak.txtFrom.Text, speak.txtTo.Text, speak.lblBookChap.Text))
+                ' Another voice picked with the From box emptied.
+                speak.txtFrom.Text = ""
+                speak.cboVoice.SelectedIndex = 0
+                Assert.Equal(1, DBTier.cTTSEngineFlag)
             End Sub)
     End Sub
 
@@ -46,6 +50,18 @@ Public Class SpeechTests
                     Assert.Equal(If(voice = "English", " And God said, Let there be light: and there was light.", " 神说：要有光，就有了光。"), Forms.speakVerses.rtbVerseSpeak.Text)
                 End Sub)
         Next
+        ' Where the system is neither XP nor Vista, as under Mono, the list is empty and the engine's
+        ' default voice reads.
+        StartProgram()
+        Run(Sub()
+                Forms.Browser.btnSpeak.PerformClick()
+                Assert.Empty(Forms.speakVerses.cboVoice.Items)
+                Forms.speakVerses.txtTo.Text = "1"
+            End Sub)
+        Dim beforeDefault As Integer = Spoken()
+        Run(Sub() Forms.speakVerses.btnPlay.PerformClick())
+        Assert.Equal(beforeDefault + 1, Spoken())
+        Run(Sub() Assert.True(Forms.speakVerses.btnPlay.Enabled))
     End Sub
 
     <Fact>

@@ -44,6 +44,11 @@ Public Class StartTests
         StartProgram("19023")
         Run(Sub()
                 Forms.Browser.btnCFont.PerformClick()
+                ' A right-click on a search result (John 3:16) opens the bookmark window; Psalm 23 stays shown.
+                Forms.Browser.txtPY.Text = "loved"
+                Forms.Browser.tsbSeekVerses.PerformClick()
+                Forms.foundList.lvwFoundVerses.Items(0).Selected = True
+                Forms.foundList.lvwFoundVerses.GetType().GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.foundList.lvwFoundVerses, New Object() {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
                 Forms.Browser.Close()
             End Sub)
         Dim saved As String = File.ReadAllText(InFolder("InitParams.xml"))
@@ -75,6 +80,13 @@ Public Class StartTests
                 browser.ChapterNr.Text = "3"
                 Press(browser.ChapterNr, ChrW(13))
                 Assert.Equal("1003024", DBTier.inVerseIDmax)
+                ' A chapter's range ends at its last verse: John 7:53, Colossians 2:23.
+                browser.ChapterNr.Text = "7"
+                browser.TSButton43.PerformClick()
+                Assert.Equal("43007053", DBTier.inVerseIDmax)
+                browser.ChapterNr.Text = "2"
+                browser.TSButton51.PerformClick()
+                Assert.Equal("51002023", DBTier.inVerseIDmax)
             End Sub)
     End Sub
 
@@ -117,6 +129,42 @@ Public Class StartTests
                 Assert.Contains("&#36215;", chineseOnly)
                 Assert.DoesNotContain(".gif", chineseOnly)
             End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ThePinyinPagesGiveEachEnumerationCommaItsCellAndStopAtAVerseWithNoText()
+        StartProgram()
+        Dim db As New DBTier()
+        Try
+            Run(Sub()
+                    Dim browser = Forms.Browser
+                    browser.tsbOnOffKJV.PerformClick()
+                    ' 28 characters, three 、 with no comma in the pinyin: Revelation 21:1 of the test.
+                    db.VersesAddItem(66021001, String.Concat(Enumerable.Repeat("天地", 10)) & "甲、乙、丙、丁。", _
+                        String.Concat(Enumerable.Repeat("tian1 di4 ", 10)) & "jia3 yi3 bing3 ding1 . ")
+                    browser.ChapterNr.Text = "21"
+                    browser.TSButton66.PerformClick()
+                    Assert.Contains("ding</font></td><td><font size=2><br></font></td>", File.ReadAllText(InFolder("neargod.net")).Replace(vbCrLf, ""))
+                    browser.tsbOnOffCW.PerformClick()
+                    Dim pinyinOnly As String = File.ReadAllText(InFolder("selrorex.net"))
+                    Assert.Contains("5.gif'><br>" & vbCrLf & ".</font></td>", pinyinOnly)
+                    Assert.Equal(2, pinyinOnly.Split({"<table"}, StringSplitOptions.None).Length - 1)
+                    Assert.Equal(2, pinyinOnly.Split({"</table>"}, StringSplitOptions.None).Length - 1)
+
+                    db.VersesAddItem(66021002, Nothing, "guang1 . ")
+                End Sub)
+            ' Each page stops at the verse with no text and says so, instead of showing the verse before
+            ' it again.
+            For Each view As ToolStripButton In Run(Function() New ToolStripButton() {Forms.Browser.TSButton66, Forms.Browser.tsbOnOffCW, Forms.Browser.tsbOnOffPY})
+                Assert.Equal("Specified cast is not valid.", RunDismissing(Sub() view.PerformClick()))
+            Next
+        Finally
+            Run(Sub()
+                    For Each added In db.VersesList().Tables("CUVPY").Select("VerseID >= 66021001 AND VerseID <= 66021002")
+                        db.VersesDeleteItem(CInt(added("ID")))
+                    Next
+                End Sub)
+        End Try
     End Sub
 
     <Fact>
