@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' The bookmark window, the web sites window and the side toolbar built from what they save.
 ''' </summary>
@@ -16,7 +14,7 @@ Public Class BookMarksTests
                 Forms.Browser.tsbSeekVerses.PerformClick()
                 Dim results As ListView = Forms.foundList.lvwFoundVerses
                 results.Items(0).Selected = True
-                results.GetType().GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(results, New Object() {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
+                RightClick(results)
                 Assert.True(Forms.BookMarks.Visible)
                 Assert.Equal(("John", "3", "16"), (Forms.BookMarks.txtBookID.Text, Forms.BookMarks.txtChapID.Text, Forms.BookMarks.txtVerseID.Text))
                 Forms.BookMarks.btnAddBM.PerformClick()
@@ -69,11 +67,10 @@ Public Class BookMarksTests
                 Forms.Sites.btnAddSite.PerformClick()
                 ' A click that leaves no row selected, then Update, change nothing.
                 Dim list As ListView = Forms.Sites.lvwWebSites
-                Dim click As MethodInfo = list.GetType().GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance)
                 list.Items(0).Selected = True
-                click.Invoke(list, New Object() {EventArgs.Empty})
+                Raise(list, "OnClick", EventArgs.Empty)
                 list.Items(0).Selected = False
-                click.Invoke(list, New Object() {EventArgs.Empty})
+                Raise(list, "OnClick", EventArgs.Empty)
                 Forms.Sites.txtWebSite.Text = "Psalm"
                 Forms.Sites.btnUpdate.PerformClick()
                 Assert.Equal({"Psalms|http://localhost/psalms.htm"}, Rows(list))

@@ -48,7 +48,7 @@ Public Class StartTests
                 Forms.Browser.txtPY.Text = "loved"
                 Forms.Browser.tsbSeekVerses.PerformClick()
                 Forms.foundList.lvwFoundVerses.Items(0).Selected = True
-                Forms.foundList.lvwFoundVerses.GetType().GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.foundList.lvwFoundVerses, New Object() {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
+                RightClick(Forms.foundList.lvwFoundVerses)
                 Forms.Browser.Close()
             End Sub)
         Dim saved As String = File.ReadAllText(InFolder("InitParams.xml"))
@@ -193,7 +193,7 @@ Public Class StartTests
                 Assert.True(Forms.foundList.Visible)
                 Assert.Equal("John|3|16|For God so loved the world, that he gave his only begotten Son, that whosoever believeth in him should not perish, but have everlasting life.", Rows(Forms.foundList.lvwFoundVerses).Single())
                 Forms.foundList.lvwFoundVerses.Items(0).Selected = True
-                Forms.foundList.lvwFoundVerses.GetType().GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Forms.foundList.lvwFoundVerses, New Object() {EventArgs.Empty})
+                Raise(Forms.foundList.lvwFoundVerses, "OnDoubleClick", EventArgs.Empty)
                 Assert.Equal(("John", "3", "43003036"), (browser.lblBook.Text, browser.ChapterNr.Text, DBTier.inVerseIDmax))
 
                 browser.txtPY.Text = "earth"

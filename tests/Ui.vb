@@ -148,9 +148,24 @@ Friend Module Ui
     End Function
 
     ''' <summary>
+    ''' Raises an event of a control as the user's input would, through its protected On... method
+    ''' (such as "OnClick").
+    ''' </summary>
+    Public Sub Raise(ByVal target As Object, ByVal onEvent As String, ByVal args As EventArgs)
+        target.GetType().GetMethod(onEvent, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {args})
+    End Sub
+
+    ''' <summary>
     ''' Types a key into a control, as KeyPress sees it.
     ''' </summary>
     Public Sub Press(ByVal target As Object, ByVal key As Char)
-        target.GetType().GetMethod("OnKeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, New Object() {New KeyPressEventArgs(key)})
+        Raise(target, "OnKeyPress", New KeyPressEventArgs(key))
+    End Sub
+
+    ''' <summary>
+    ''' Right-clicks a list, as MouseDown sees it.
+    ''' </summary>
+    Public Sub RightClick(ByVal list As ListView)
+        Raise(list, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
     End Sub
 End Module
