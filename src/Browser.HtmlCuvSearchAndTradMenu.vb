@@ -32,31 +32,25 @@ Partial Public Class Browser
     ''' page without pinyin, then loads it into WebBrowser1.
     ''' </summary>
     Private Sub showHtmNOpy(ByVal minVerseID As String, ByVal maxVerseID As String)
-        Dim MyCommand As New OleDbCommand
         Dim connection As OleDbConnection
-        Dim strSQL, strVerseIDKJV, strVerseIDCW, VerseIDStr As String
-        Dim minVerseIDValue As Integer
+        Dim VerseIDStr As String
         Dim command As OleDbCommand
         Dim dataReader As OleDbDataReader
-        Dim IDB, IDE, ll, ID1, ID2, IDBK, IDBE As Integer
-        Dim verseParam As New OleDbParameter
+        Dim IDE, ll As Integer
         Dim minParam As New OleDbParameter
         Dim maxParam As New OleDbParameter
-        Dim shtmFileName, head0, head1, head2, head3, head4, tbl0, tbl, tbl1, sbt0, sbt1, bsor1, bby1, bsor2, bty2, tbl_ty, tbl_tr As String
-        Dim trc1, tdc1, tdc2, p1, p2, bdnn, sbec1, brn1, bfn1, sbty2, sbtd2 As String
-        Dim tdc0, c_Font, strdW0, strdW1, strKJV As String
+        Dim shtmFileName, head0, head1, head2, head3, head4, tbl0, tbl, sbt0, sbt1, bsor2, tbl_ty, tbl_tr As String
+        Dim p1, p2 As String
+        Dim tdc0, strdW0, strdW1 As String
         Dim bkn As UInteger
         Dim barKJV() As Byte
-        Dim e10000, s20 As String
-        Dim myunicodeStr As String
+        Dim e10000 As String
         Dim enc As Encoding = System.Text.Encoding.Unicode
         ' A failing statement ends the page: the file and the connection are closed, the error is
         ' shown and the browser keeps the page it had.
         On Error GoTo PageFailed
         e10000 = ""
-        c_Font = " "
         Dim vcount As Integer = 0
-        strKJV = CStr(0)
         ' cfontSimpFlag 0 reads the Verse column and any other value reads VerseS. The other
         ' columns, the range filter and the order are the same in both queries.
         If DBTier.cfontSimpFlag = 0 Then
@@ -84,21 +78,15 @@ Partial Public Class Browser
         tbl0 = "<table width='100%' border='0'>"
         tbl_tr = "<tr>"
         tbl = "<td width='6%' valign='top'><div align='center'><font color='maroon'>"
-        tbl1 = "<br></font></div></td>"
         tbl_ty = ""
         tdc0 = "<td width='94%'>"
         strdW1 = "<font size=4 face='MingLiU'>"
         sbt0 = "</font>"
         sbt1 = "</tr>"
-        brn1 = "</tr>"
-        bsor1 = "<tr align=""center"" class='wd'>"
         bsor2 = "</table>"
-        tdc1 = "<td>"
-        tdc2 = "</td>"
         p1 = "</body>"
         p2 = "</html>"
 
-        IDB = 30
         ' The name is joined without a separator, so tempPathString must already end with one.
         ' Every call writes the same file and replaces the previous page.
         shtmFileName = tempPathString & "selrorex.htm"
@@ -142,7 +130,6 @@ Partial Public Class Browser
             ' vcount numbers the rows 1, 2, 3 in VerseID order. It is a running count, not the
             ' verse number held in VerseID.
             PrintLine(1, vcount)
-            tbl1 = "</span></sup></p></td><td valign=top class='Normal'> <p><style='font-size:12pt;'>"
             PrintLine(1, tbl_ty)
             PrintLine(1, tdc0)
             PrintLine(1, strdW1)
@@ -213,7 +200,6 @@ PageFailed:
             End If
         Else
             lvwKJVCUVpy.Hide()
-            DBTier.pyOnOffFlag = DBTier.pyOnOffFlag
             If DBTier.pyOnOffFlag = 0 Then
                 showHtmNOpy(DBTier.inVerseIDmin, DBTier.inVerseIDmax)
             Else
@@ -230,8 +216,6 @@ PageFailed:
         If e.Button = MouseButtons.Right Then
             Dim lngchapID As Integer
             Dim lngverseID As Integer
-            DBTier.strBookNr = DBTier.strBookNr
-            DBTier.strChapterNr = DBTier.strChapterNr
             BookMarks.txtChapID.Text = CStr(lngchapID)
             BookMarks.txtVerseID.Text = CInt(DBTier.strVerseNr)
             BookMarks.Show()
@@ -260,12 +244,10 @@ PageFailed:
     Private Sub txtCW_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCW.KeyPress
         'sub: txtCW_KeyPress
         'purpose: collect user seeking  words in Verse
-        Dim strCW As String
         ' Any key press closes the earlier result window. Only Enter starts a new search.
         foundList.Close()
         foundList.Dispose()
         DBTier.seekMatchFalg = 0
-        strCW = ""
         ' If both boxes are empty, Enter opens nothing, and the earlier result window is already
         ' closed.
         If e.KeyChar = Chr(13) Then
@@ -289,7 +271,6 @@ PageFailed:
     ''' </summary>
     Private Sub txtPY_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtPY.KeyPress
         'purpose: collect user seeking  words in Verse
-        Dim strCW As String
         foundList.Close()
         foundList.Dispose()
         DBTier.seekMatchFalg = 0
@@ -308,7 +289,6 @@ PageFailed:
     ''' </summary>
     Private Sub searchCW_PY()
         'purpose: collect user seeking  words in Verse
-        Dim strCW As String
         foundList.Close()
         foundList.Dispose()
         DBTier.seekMatchFalg = 0

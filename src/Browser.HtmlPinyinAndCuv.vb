@@ -15,7 +15,6 @@ Partial Public Class Browser
     Private Sub showHtm(ByVal minVerseID As String, ByVal maxVerseID As String)
         Dim AsciiCode As String
         Dim unicode As UInteger
-        Dim cmd As OleDbCommand = New OleDbCommand()
         Dim nn As Integer, t As Integer
         Dim numSpace As Integer, iii As Integer
         Dim stringVerseNum As String
@@ -25,15 +24,13 @@ Partial Public Class Browser
         Dim rdr As OleDbDataReader
         Dim enPyNumPosNg() As Integer
         Dim cnstrBaB As String
-        Dim startPos As Integer
         Dim htmTable6AA As String
         Dim htmTable1 As String
         Dim htmHead2 As String
         Dim htmTable85A As String
         Dim htmHead1 As String
         Dim htmTable8A As String
-        Dim ii As Integer, k As Integer, endPos As Integer, lastOneJP As Integer, i As Integer
-        Dim prm As OleDbParameter = New OleDbParameter()
+        Dim ii As Integer, k As Integer, i As Integer
         Dim prmMin, prmMax As New OleDbParameter
         Dim PosOfCommaChinese As Integer, startspace As Integer, lastSpace As Integer
         Dim PosOfSpace() As Integer, PosOfCharLeft() As Integer
@@ -65,7 +62,6 @@ Partial Public Class Browser
         On Error GoTo PageFailed
         spaceStr = " "
         Dim html As String
-        Dim kk As Integer = 0
         Dim stringNum As String = 0
         Dim objGraphic As Graphics
         Dim fntVdo As Font
@@ -216,7 +212,6 @@ Partial Public Class Browser
                     aChar = "("
                     startspace = InStr(1, PyArray00(iii), aChar, CompareMethod.Text)
                     If startspace = 0 Then
-                        lastOneJP = Len(PyArray00(iii))
                         t = t + 1
                         ReDim Preserve enPyNumPosNg(t)
                         enPyNumPosNg(t) = stringNum + 1
@@ -226,7 +221,6 @@ Partial Public Class Browser
                     aChar = ")"
                     lastSpace = InStr(1, PyArray00(iii), aChar, CompareMethod.Text)
                     If lastSpace = 0 Then
-                        lastOneJP = Len(PyArray00(iii))
                         t = t + 1
                         ReDim Preserve enPyNumPosNg(t)
                         enPyNumPosNg(t) = stringNum + 1
@@ -240,7 +234,6 @@ Partial Public Class Browser
                     aChar = "."
                     PosOfPeriod = InStr(1, PyArray00(iii), aChar, CompareMethod.Text)
                     If PosOfCommaChinese = 0 And PosOfPeriod = 0 Then
-                        lastOneJP = Len(PyArray00(iii))
                         t = t + 1
                         ReDim Preserve enPyNumPosNg(t)
                         enPyNumPosNg(t) = stringNum + 1
@@ -253,7 +246,6 @@ Partial Public Class Browser
                     aChar = "."
                     PosOfPeriod = InStr(1, PyArray00(iii), aChar, CompareMethod.Text)
                     If PosOfCommaChinese = 0 And PosOfPeriod = 0 Then
-                        lastOneJP = Len(PyArray00(iii))
                         t = t + 1
                         ReDim Preserve enPyNumPosNg(t)
                         enPyNumPosNg(t) = stringNum + 1
@@ -266,7 +258,6 @@ Partial Public Class Browser
                     aChar = "."
                     PosOfPeriod = InStr(1, PyArray00(iii), aChar, CompareMethod.Text)
                     If PosOfCommaChinese = 0 And PosOfPeriod = 0 Then
-                        lastOneJP = Len(PyArray00(iii))
                         t = t + 1
                         ReDim Preserve enPyNumPosNg(t)
                         enPyNumPosNg(t) = stringNum + 1
@@ -282,14 +273,12 @@ Partial Public Class Browser
             For k = 1 To numChar
                 whichChoice = whichChoice & PyArray00(k) & " "
                 objGraphic = Me.CreateGraphics
-                textSize = New SizeF
                 fntVdo = New Font("Tahoma", 9)
                 ' Measures the pinyin joined so far in Tahoma 9 on this form. Once it is wider
                 ' than 744 pixels, k is stepped back to the last token that fit.
                 textSize = objGraphic.MeasureString(whichChoice, fntVdo)
                 fntVdo.Dispose()
                 If textSize.Width > 744 Then
-                    textSize.Width = textSize.Width
                     k = k - 1
                     objGraphic.Dispose()
                     Exit For
@@ -450,8 +439,6 @@ Partial Public Class Browser
                         ' Byte offsets are twice the 0-based character index. For nn = 1 the row
                         ' starts at byte 58, which is character 29 (the 30th), and ends at byte
                         ' 117, so it pairs with pinyin tokens 30 to 59.
-                        startPos = (textNumber * nn - 1) * 2
-                        endPos = (textNumber * nn - 1) * 2 + textNumber * 2 - 1
                         For ii = (textNumber * nn - 1) * 2 To (textNumber * nn - 1) * 2 + textNumber * 2 - 1 Step 2
                             unicode = bytes4(ii + 1) * 256 + bytes4(ii)
 
@@ -549,7 +536,6 @@ Partial Public Class Browser
             End If
             PrintLine(1, htmTable5A)
             PrintLine(1, htmTable7)
-            kk = kk + 1
 
         End While
         PrintLine(1, htmTable85A)

@@ -16,12 +16,11 @@ Partial Public Class Browser
     ''' text.
     ''' </summary>
     Private Sub showHtmOnlyPY(ByVal minVerseID As String, ByVal maxVerseID As String)
-        Dim i As Int32, myCom2 As New OleDbCommand
+        Dim i As Int32
         Dim Sql As String, myConnection As OleDbConnection
         Dim ResultDataReader As OleDbDataReader
         Dim myCom3 As OleDbCommand
         Dim txtFilename As String
-        Dim varassetsbl As New OleDbParameter, varassetsnamebl As New OleDbParameter, varassetstypebl As New OleDbParameter '定義參數
         Dim iCrMx As Integer, iCrOnMx As Integer, CrMx() As Integer, CrOnMx() As Integer, OnMx() As Integer
         Dim iCrMxB As Integer, i1 As Integer, iLen As Integer
 
@@ -34,10 +33,9 @@ Partial Public Class Browser
         Dim iTar As Integer
         Dim TarCrS As Integer
         Dim strCU As String, strWord As String, strAPC As String, strPre As String
-        Dim ArrAccword() As String, LenAQMi As Integer
+        Dim ArrAccword() As String
         Dim strGoodInS As Integer, strGoodInY As Integer, strGoodInX As Integer, strGoodInYc As Integer
-        Dim VCount As Int32, CountVerseOnePs As Int32
-        Dim TextCode As Encoding = Encoding.Unicode
+        Dim CountVerseOnePs As Int32
 
         ' A failing statement ends the page: the file and the connection are closed, the error is
         ' shown and the browser keeps the page it had.
@@ -46,7 +44,6 @@ Partial Public Class Browser
         ' punctuation mark.
         AQSearchStr = " "
 
-        VCount = 0
         iCr = 0
 
         ' OleDb binds "?" markers by position, so the two AddWithValue calls below must stay in
@@ -62,14 +59,12 @@ Partial Public Class Browser
         Dim strScriptHeadB As String, strPyls As String
         Dim strScriptP As String
         Dim strScriptQa As String
-        Dim strScriptQb As String, strScriptBa As String, strScriptBb As String
-        Dim strScriptE As String, strScriptF As String, strPresc As String
-        Dim strPresa As String, strPreb As String, strWhiteSpace As String
+        Dim strScriptBb As String
+        Dim strScriptE As String, strScriptF As String
+        Dim strPresa As String, strPreb As String
         Dim strPreC As String, StrLine As String
 
-        Dim strScriptGc As String, strScriptJ As String
-
-        Dim strScriptGd As String
+        Dim strScriptGc As String
 
         strScriptA = "<html>"
         strScriptHeadB = "<head>"
@@ -81,14 +76,8 @@ Partial Public Class Browser
         StrLine = "<td><font size=3 face=""Tahoma""><img src='"
         strWord = ".gif'><br>"
         strPreb = "</font></td>"
-        strWhiteSpace = "<td><font size=2><br>"
         strScriptBb = "</tr>"
-        strScriptQb = "<tr align=""center"" class='wd'>"
-        strScriptBa = "<font size=3 face=""MingLiU"">"
-        strPresc = "</font>"
         strScriptGc = "</table>"
-        strScriptJ = "<td>"
-        strScriptGd = "</td>"
 
         strScriptE = "</head>"
         strScriptF = "</html>"
@@ -187,7 +176,6 @@ Partial Public Class Browser
                     strQ = "("
                     strGoodInS = InStr(1, AQMi(i1), strQ, CompareMethod.Text)
                     If strGoodInS = 0 Then
-                        LenAQMi = Len(AQMi(i1))
                         iCrOnMx = iCrOnMx + 1
                         ReDim Preserve OnMx(iCrOnMx)
                         OnMx(iCrOnMx) = iCr + 1
@@ -198,7 +186,6 @@ Partial Public Class Browser
                     strQ = ")"
                     strGoodInY = InStr(1, AQMi(i1), strQ, CompareMethod.Text)
                     If strGoodInY = 0 Then
-                        LenAQMi = Len(AQMi(i1))
                         iCrOnMx = iCrOnMx + 1
                         ReDim Preserve OnMx(iCrOnMx)
                         OnMx(iCrOnMx) = iCr + 1
@@ -210,7 +197,6 @@ Partial Public Class Browser
                     strQ = "."
                     strGoodInYc = InStr(1, AQMi(i1), strQ, CompareMethod.Text)
                     If strGoodInX = 0 And strGoodInYc = 0 Then
-                        LenAQMi = Len(AQMi(i1))
                         iCrOnMx = iCrOnMx + 1
                         ReDim Preserve OnMx(iCrOnMx)
                         OnMx(iCrOnMx) = iCr + 1
@@ -222,7 +208,6 @@ Partial Public Class Browser
                     strQ = "."
                     strGoodInYc = InStr(1, AQMi(i1), strQ, CompareMethod.Text)
                     If strGoodInX = 0 And strGoodInYc = 0 Then
-                        LenAQMi = Len(AQMi(i1))
                         iCrOnMx = iCrOnMx + 1
                         ReDim Preserve OnMx(iCrOnMx)
                         OnMx(iCrOnMx) = iCr + 1
@@ -234,7 +219,6 @@ Partial Public Class Browser
                     strQ = "."
                     strGoodInYc = InStr(1, AQMi(i1), strQ, CompareMethod.Text)
                     If strGoodInX = 0 And strGoodInYc = 0 Then
-                        LenAQMi = Len(AQMi(i1))
                         iCrOnMx = iCrOnMx + 1
                         ReDim Preserve OnMx(iCrOnMx)
                         OnMx(iCrOnMx) = iCr + 1
@@ -247,18 +231,15 @@ Partial Public Class Browser
             ' pixels. i is then the last token that fit.
             For i = 1 To iCrMxB
                 strPre = strPre + AQMi(i) + " "
-                Dim g, gr As Graphics
+                Dim g As Graphics
                 Dim f As Font
                 Dim size As SizeF
                 g = Me.CreateGraphics
-                size = New SizeF
                 f = New Font("Tahoma", 9)
                 size = g.MeasureString(strPre, f)
                 f.Dispose()
 
                 If size.Width > 744 Then
-                    size.Width = size.Width
-
                     i = i - 1
                     g.Dispose()
                     Exit For
@@ -522,8 +503,6 @@ Partial Public Class Browser
 
             PrintLine(1, strScriptGc)
 
-            VCount = VCount + 1
-
         End While
 
         PrintLine(1, strScriptE)
@@ -532,8 +511,6 @@ Partial Public Class Browser
 
         ' The file is closed, and its output written out, before the browser is told to load it.
         FileClose(1)
-
-        VCount = VCount
 
         myConnection.Close()
         ' The page is opened from its local path. Relative image names such as "4.gif" resolve

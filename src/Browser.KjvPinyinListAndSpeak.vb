@@ -7,7 +7,6 @@ Partial Public Class Browser
     ''' placed side by side on consecutive rows.
     ''' </summary>
     Private Sub showKJV_PY(ByVal minVerseID As String, ByVal maxVerseID As String)
-        Dim dbcmdSeek As New OleDb.OleDbCommand
         Dim t As Integer
         Dim r As Integer
         Dim mySplit As Integer
@@ -18,7 +17,6 @@ Partial Public Class Browser
         Dim d As Integer
         Dim parm As New OleDb.OleDbParameter
         Dim parmVerseID As New OleDb.OleDbParameter
-        Dim parmVersePY As New OleDb.OleDbParameter
 
         Dim counter As Integer
         Dim strVNbr As String
@@ -28,7 +26,6 @@ Partial Public Class Browser
         Dim strNbr As String
         Dim myArrayPY() As String
         Dim strRemainderV As String
-        Dim unicodeText As System.Text.Encoding = System.Text.Encoding.Unicode
 
         strV = " "
         gintLastLine_Num = 0

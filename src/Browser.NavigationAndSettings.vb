@@ -177,7 +177,7 @@ Partial Public Class Browser
         ' The text is converted to a number, so "5" becomes 4. Empty or non-numeric text throws
         ' InvalidCastException.
         ChapterNr.Text = ChapterNr.Text - 1
-        DBTier.strChapterNr = CStr(ChapterNr.Text)
+        DBTier.strChapterNr = ChapterNr.Text
         ' The string is compared as a number, so stepping back from chapter 1 gives "0" and is
         ' clamped to 1.
         If DBTier.strChapterNr <= 0 Then
@@ -192,7 +192,7 @@ Partial Public Class Browser
         ' With Option Strict Off, the text is converted to a number before adding, so "5" becomes
         ' 6; empty or non-numeric text throws InvalidCastException.
         ChapterNr.Text = ChapterNr.Text + 1
-        DBTier.strChapterNr = CStr(ChapterNr.Text)
+        DBTier.strChapterNr = ChapterNr.Text
         ' Stepping past the last chapter of the current book clamps to DBTier.totalChapNbr instead
         ' of moving to the next book.
         If ChapterNr.Text > DBTier.totalChapNbr Then
@@ -218,16 +218,13 @@ Partial Public Class Browser
     End Sub
     '**********************************************************************************
     Private Sub saveParams(ByVal inSimpFlag As Integer, ByVal inBCVid As String, ByVal inSpkEngine As String)
-        Dim inLastStudy As String = ""
         ' This constructor creates the file or overwrites the existing one, so every save replaces
         ' all stored settings.
         Dim xmlWrite As New XmlTextWriter(DBTier.xmlLSPath, System.Text.Encoding.UTF8)
-        Dim ListViewItem1 As System.Windows.Forms.ListViewItem
         With xmlWrite
             .Formatting = Formatting.Indented
             .WriteStartDocument()
             .WriteStartElement("InitParams")
-            ListViewItem1 = New System.Windows.Forms.ListViewItem
             .WriteStartElement("Param")
 
             ' These element names must match the ones getParams reads, or the saved values will

@@ -196,13 +196,9 @@ Partial Public Class Browser
         Dim oleCMD As New OleDbCommand
         Dim oleCN As OleDbConnection
         Dim oleCMDr As OleDbDataReader
-        Dim myParamVID As New OleDbParameter()
-        Dim myParamFIELD As New OleDbParameter()
-        Dim myParamKEYWORD As New OleDbParameter()
         Dim nrow, row_num As Integer
         Dim varray As String, kjvray As String
         Dim pyray As String
-        Dim PytoHz As Encoding = System.Text.Encoding.Unicode
         Dim keyText As String
         Dim tempKey As String
         Dim pos1 As Integer
@@ -372,12 +368,8 @@ Partial Public Class Browser
         Dim oleCMD As New OleDbCommand
         Dim oleCN As OleDbConnection
         Dim oleCMDr As OleDbDataReader
-        Dim myParamVID As New OleDbParameter()
-        Dim myParamFIELD As New OleDbParameter()
-        Dim myParamKEYWORD As New OleDbParameter()
         Dim nrow, row_num, rowIn, rowIn2 As Integer
         Dim kjvline As String, kjvray() As String = {""}, cuvray() As String = {""}
-        Dim PytoHz As Encoding = System.Text.Encoding.Unicode
         Dim keyText As String
         Dim pos1 As Integer
         Dim cuvtempKey As String

@@ -139,7 +139,6 @@ Public Class DBTier
         Dim dbcmdEditVerse As New OleDb.OleDbCommand
         Dim dbConnection As OleDb.OleDbConnection
         Dim verseID As String
-        Dim parm As New OleDb.OleDbParameter
         Dim parmVerseID As New OleDb.OleDbParameter
         Dim parmVerse As New OleDb.OleDbParameter
         Dim parmVersePY As New OleDb.OleDbParameter
@@ -257,15 +256,12 @@ Public Class DBTier
 
     Public Sub VerseGetItem(ByVal VNbr As Integer)
 
-        Dim dbcmdSeek As New OleDb.OleDbCommand
         Dim strQuery As String
         Dim verseID As String
         Dim dbConnection As OleDb.OleDbConnection
         Dim cmd As OleDb.OleDbCommand
         Dim dbReader As OleDb.OleDbDataReader
         Dim parm As New OleDb.OleDbParameter
-        Dim parmVerse As New OleDb.OleDbParameter
-        Dim parmVersePY As New OleDb.OleDbParameter
 
         ' Same chapter padding as in VerseUpdateItem, and it likewise overwrites the shared
         ' strChapterNr.
@@ -305,8 +301,6 @@ Public Class DBTier
             cmd.Connection = dbConnection
             dbReader = cmd.ExecuteReader(CommandBehavior.SingleResult)
 
-            Dim strnVNbr As Integer
-            strnVNbr = VNbr
             ' The result of Read is not checked. With no matching row, GetString throws and the
             ' message box shows. strVerse and strVersePY then keep their previous values.
             dbReader.Read()
@@ -327,15 +321,12 @@ Public Class DBTier
     ''' </summary>
     Public Sub VerseIDGetItem(ByVal VerseID As String)
 
-        Dim dbcmdSeek As New OleDb.OleDbCommand
         Dim strQuery As String
         Dim strVerseID As String
         Dim dbConnection As OleDb.OleDbConnection
         Dim cmd As OleDb.OleDbCommand
         Dim dbReader As OleDb.OleDbDataReader
         Dim parm As New OleDb.OleDbParameter
-        Dim parmVerse As New OleDb.OleDbParameter
-        Dim parmVersePY As New OleDb.OleDbParameter
 
         strVerseID = VerseID
 
@@ -378,7 +369,6 @@ Public Class DBTier
         Dim dbcmdEditVerse As New OleDb.OleDbCommand
         Dim dbConnection As OleDb.OleDbConnection
         Dim strVerseID As String
-        Dim parm As New OleDb.OleDbParameter
         Dim parmVerseID As New OleDb.OleDbParameter
         Dim parmVerseIDCUV As New OleDb.OleDbParameter
         Dim parmVerseIDPY As New OleDb.OleDbParameter

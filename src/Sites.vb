@@ -128,7 +128,7 @@ Public Class Sites
         Dim selCount As Integer = selItem.Count
         For ii = 0 To selCount - 1
             ReDim Preserve selItemIdx(ii + 1)
-            selItemIdx(ii) = CInt(selItem(ii).ToString)
+            selItemIdx(ii) = selItem(ii)
         Next
 
 
@@ -285,7 +285,6 @@ Public Class Sites
         Static inDrag As Boolean = False
         Static lastIndex As Integer = 0
 
-        Dim yi As Integer = 0
         Dim targetPoint As Point
 
         Try
@@ -297,8 +296,7 @@ Public Class Sites
                 inDrag = True
             End If
             'Get the y coordinate of the listview beginning
-            'Convert it to integer
-            Dim y As Integer = CInt(lvwWebSites.Top.ToString)
+            Dim y As Integer = lvwWebSites.Top
             ' Retrieve the item at the drop location.
             targetPoint = Me.PointToClient(New Point(e.X, e.Y))
             ' The point is relative to the form, so the list's Top is subtracted to reach list
@@ -365,7 +363,7 @@ Public Class Sites
             'Start writing the root node
             .WriteStartElement("WebSites")
             'Start Writing child nodes
-            Dim tmpLVI As New ListViewItem
+            Dim tmpLVI As ListViewItem
             ' Items are written in their current display order, so sorting and dragging are kept.
             ' Name is written before URL, which is the order LoadList needs.
             For Each tmpLVI In lvwWebSites.Items

@@ -5,7 +5,6 @@ Imports System.Int32
 Imports SpeechLib
 
 Imports System
-Imports System.Deployment.Application
 Imports System.Windows.Forms
 ''' <summary>
 ''' Search result window. Loading runs VerseSearch on seekVersePY and seekVerse and lists the hits.
@@ -24,10 +23,8 @@ Public Class foundList
         Dim gstrVerseOne As String
         Dim gstrVerses As String
 
-        Dim BookNr As Integer
         Dim ChapterNr As Integer
         Dim VerseNr As Integer
-        Dim VersePY As String
         Dim ii As Integer
         Me.lvwFoundVerses.Items.Clear()
         ds = VerseSearch(seekVersePY, seekVerse)
@@ -88,7 +85,6 @@ Public Class foundList
 
 
                 ReDim Preserve gstrVersePY(ii)
-                VersePY = ds.Tables(0).Rows(i)(3).ToString
                 gstrVersePY(ii) = ds.Tables(0).Rows(i)(3).ToString
 
             Next
@@ -103,7 +99,6 @@ Public Class foundList
     Private Sub ListViewMakeRow(ByVal lvw As ListView, _
         ByVal item_title As String, ByVal ParamArray subitem_titles() As String)
         Dim new_item As ListViewItem = lvw.Items.Add(item_title)
-        Dim subitem_title As String
         For i As Integer = subitem_titles.GetLowerBound(0) To _
                            subitem_titles.GetUpperBound(0)
             new_item.SubItems.Add(subitem_titles(i))
@@ -128,7 +123,6 @@ Public Class foundList
         Next i
     End Sub
     Private Sub foundList_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseDoubleClick
-        Dim str1 As String = Me.lvwFoundVerses.SelectedItems.ToString()
 
     End Sub
 
@@ -151,11 +145,8 @@ Public Class foundList
     ''' </summary>
     Function VerseSearch(ByVal VerseSeekPY As String, ByVal VerseSeek As String) As DataSet
         Dim pyStr(4) As String
-        Dim SQLs As String
         If KJVOnOffFlag = 0 Then
             pyStr(0) = "a" : pyStr(1) = "e" : pyStr(2) = "i" : pyStr(3) = "o" : pyStr(4) = "u"
-            VerseSeekPY = [VerseSeekPY]
-            VerseSeek = [VerseSeek]
             Dim SQLStr As String = ""
 
             Dim i As Integer
@@ -273,11 +264,9 @@ Public Class foundList
 
     Private Sub lvwFoundVerses_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvwFoundVerses.DoubleClick
 
-        Dim VerseSeek As String
         Dim iSele As Integer
         Dim ichap As Integer
         iSele = Me.lvwFoundVerses.SelectedItems(0).Index
-        VerseSeek = Me.lvwFoundVerses.SelectedItems(0).Text
 
         ' SelectedItems(0).Index + 1 maps the row back to its VerseID slot. This holds only while
         ' the list keeps the order rows were added in, so the list must not be sorted.
@@ -285,7 +274,7 @@ Public Class foundList
         ' Book numbers come out unpadded, e.g. "1" from "1001001". A padded "01" would match no
         ' branch below, and nothing would open.
         strBookNr = Mid(VerseID, 1, Len(VerseID) - 6)
-        strChapterNr = Mid$(VerseID, Len(strBookNr) + +1, 3)
+        strChapterNr = Mid$(VerseID, Len(strBookNr) + 1, 3)
         ichap = CInt(strChapterNr)
         ' The round trip through CInt strips padding, so "012" becomes "12". strVerseNr below
         ' keeps its padding, e.g. "005".
@@ -293,7 +282,7 @@ Public Class foundList
         ' strBookNr, strChapterNr, strVerseNr and Browser.ChapterNr are all set before the book
         ' button handler below is called.
         Browser.ChapterNr.Text = ichap
-        strVerseNr = Mid$(VerseID, Len(strBookNr) + +4, 3)
+        strVerseNr = Mid$(VerseID, Len(strBookNr) + 4, 3)
 
         ' Book numbers 1 to 66 call TSButton1_Click to TSButton66_Click. Any other value calls
         ' none.
@@ -442,19 +431,17 @@ Public Class foundList
         On Error Resume Next
         '右击菜单
         If e.Button = Windows.Forms.MouseButtons.Right Then
-            Dim VerseSeek As String
             Dim iSele As Integer
             Dim ichap As Integer
             iSele = lvwFoundVerses.SelectedItems(0).Index
-            VerseSeek = lvwFoundVerses.SelectedItems(0).Text
 
             Dim VerseID As String = gstrVerseID(iSele + 1)
             strBookNr = Mid(VerseID, 1, Len(VerseID) - 6)
-            strChapterNr = Mid$(VerseID, Len(strBookNr) + +1, 3)
+            strChapterNr = Mid$(VerseID, Len(strBookNr) + 1, 3)
             ichap = CInt(strChapterNr)
             strChapterNr = CStr(ichap)
             Browser.ChapterNr.Text = ichap
-            strVerseNr = Mid$(VerseID, Len(strBookNr) + +4, 3)
+            strVerseNr = Mid$(VerseID, Len(strBookNr) + 4, 3)
 
             ' The bookmark form gets the book name and an unpadded chapter and verse; "005"
             ' becomes 5.

@@ -32,7 +32,6 @@ Public Class speakVerses
             ' added.
             Dim VoiceEngine() As String = New String(0) {}
             For i = 0 To cboVoiceCount - 1
-                cboVoice.Items.Item(i) = cboVoice.Items.Item(i)
                 k = InStr(1, cboVoice.Items.Item(i), "Microsoft", CompareMethod.Text)
                 If k > 0 Then
                     ReDim Preserve VoiceEngine(j)
@@ -75,7 +74,6 @@ Public Class speakVerses
             MsgBox("No Speech installed!")
         End Try
 
-        inVerseIDmax = inVerseIDmax
         ' The ID is split from the right: the last 3 digits are the final verse, the 3 before that
         ' are the chapter, and the rest is the leading part. For example, "1012031" gives 1,
         ' chapter 12 and verse 31.
@@ -101,8 +99,6 @@ Public Class speakVerses
         selPhrase = rtbVerseSpeak.SelectedText
         ' A selection of a single space counts as no selection.
         If selPhrase = " " Then selPhrase = ""
-        Dim starts As Integer = rtbVerseSpeak.SelectionStart
-        Dim lengthf As Integer = rtbVerseSpeak.SelectionLength
         If selPhrase <> "" Then
             MsgBox("Not supported in FREE edition!")
             Exit Sub
@@ -135,7 +131,6 @@ Public Class speakVerses
         End If
 
         Do While versePlay <= verseEnd
-            bookChapVerse = bookChapVerse
             lblBookChap.Text = bookChapVerse & ":" & versePlay
             ' Lets queued clicks such as Pause and Stop run between verses.
             Application.DoEvents()
@@ -177,14 +172,10 @@ Public Class speakVerses
     End Sub
 
     Sub getVerse(ByVal startVNbr As Integer)
-        Dim command As New OleDbCommand
         Dim con As OleDbConnection
         Dim cmd As OleDbCommand
         Dim rdr As OleDbDataReader
         Dim sqlStr As String
-        Dim param As New OleDbParameter
-        Dim paramBook As New OleDbParameter
-        Dim paramChap As New OleDbParameter
         Dim sqlSelect As String
         Dim verseThere As String
         Dim verseS As String
@@ -278,14 +269,10 @@ Public Class speakVerses
     ''' Enter clamps From, sets versePlay and shows that verse in the box.
     ''' </summary>
     Private Sub txtFrom_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFrom.KeyPress
-        Dim command As New OleDbCommand
         Dim con As OleDbConnection
         Dim cmd As OleDbCommand
         Dim rdr As OleDbDataReader
         Dim sqlStr As String
-        Dim param As New OleDbParameter
-        Dim paramBook As New OleDbParameter
-        Dim paramChap As New OleDbParameter
         Dim sqlSelect As String
         Dim verseThere As String
         Dim verseS As String
