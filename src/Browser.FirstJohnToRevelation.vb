@@ -16,7 +16,7 @@ Partial Public Class Browser
     Friend WithEvents TSButton62 As System.Windows.Forms.ToolStripButton
     Friend WithEvents TSButton63 As System.Windows.Forms.ToolStripButton
 
-#Region "005 Click Button"
+#Region "Click Button"
 
     ''' <summary>
     ''' Shows a chapter of book 62. For chapter 3 it builds the verse range "62003000" to "62003024"
@@ -291,7 +291,7 @@ Partial Public Class Browser
     ''' Deletes the temporary file quietly. Any exception from the delete is swallowed, so the
     ''' caller is never told about a failure.
     ''' </summary>
-    Private Sub btnDeleteTempFile()
+    Private Sub DeleteTempFile()
         ' An empty name means there is no file to delete.
         If filename = "" Then Exit Sub
         Try

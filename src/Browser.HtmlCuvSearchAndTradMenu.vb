@@ -33,7 +33,7 @@ Partial Public Class Browser
     ''' </summary>
     Private Sub showHtmNOpy(ByVal minVerseID As String, ByVal maxVerseID As String)
         Dim connection As OleDbConnection
-        Dim VerseIDStr As String
+        Dim verseText As String
         Dim command As OleDbCommand
         Dim dataReader As OleDbDataReader
         Dim IDE, ll As Integer
@@ -43,13 +43,13 @@ Partial Public Class Browser
         Dim p1, p2 As String
         Dim tdc0, strdW0, strdW1 As String
         Dim bkn As UInteger
-        Dim barKJV() As Byte
-        Dim e10000 As String
+        Dim verseBytes() As Byte
+        Dim charRefs As String
         Dim enc As Encoding = System.Text.Encoding.Unicode
         ' A failing statement ends the page: the file and the connection are closed, the error is
         ' shown and the browser keeps the page it had.
         On Error GoTo PageFailed
-        e10000 = ""
+        charRefs = ""
         Dim vcount As Integer = 0
         ' cfontSimpFlag 0 reads the Verse column and any other value reads VerseS. The other
         ' columns, the range filter and the order are the same in both queries.
@@ -103,13 +103,12 @@ Partial Public Class Browser
         PrintLine(1, head4)
         While dataReader.Read()
             ' Cleared for each row so one verse's references do not carry into the next.
-            e10000 = ""
+            charRefs = ""
             vcount = vcount + 1
-            ' Column 1 is the Verse or VerseS text chosen in the SELECT, not VerseID, so despite
-            ' its name this holds the verse text.
-            VerseIDStr = dataReader.GetString(1)
-            barKJV = enc.GetBytes(VerseIDStr)
-            IDE = Len(VerseIDStr)
+            ' Column 1 is the Verse or VerseS text chosen in the SELECT.
+            verseText = dataReader.GetString(1)
+            verseBytes = enc.GetBytes(verseText)
+            IDE = Len(verseText)
             ' Encoding.Unicode yields two bytes for each character counted by Len, so the array
             ' has IDE * 2 entries and the last pair starts at IDE * 2 - 2. An empty verse gives 0
             ' To -1, so the loop runs no times and the cell is empty.
@@ -118,11 +117,11 @@ Partial Public Class Browser
                 ' 256 plus low byte, and writes it as a decimal HTML character reference. For
                 ' example 中 is U+4E2D, stored as bytes 2D 4E, so 78 * 256 + 45 = 20013 gives
                 ' "&#20013;".
-                bkn = CUInt(barKJV(ll + 1) * 256 + barKJV(ll))
-                e10000 = e10000 + "&#" + CStr(bkn) + ";"
+                bkn = CUInt(verseBytes(ll + 1) * 256 + verseBytes(ll))
+                charRefs = charRefs + "&#" + CStr(bkn) + ";"
             Next ll
 
-            VerseIDStr = e10000
+            verseText = charRefs
             PrintLine(1, head2)
             PrintLine(1, tbl0)
             PrintLine(1, tbl_tr)
@@ -136,7 +135,7 @@ Partial Public Class Browser
             ' Every character is written as a numeric reference, so the page body is plain ASCII.
             ' Its text does not depend on the encoding FileOpen writes with or on the charset in
             ' the meta tag.
-            PrintLine(1, VerseIDStr)
+            PrintLine(1, verseText)
             PrintLine(1, sbt0)
             PrintLine(1, sbt1)
 
@@ -247,7 +246,7 @@ PageFailed:
         ' Any key press closes the earlier result window. Only Enter starts a new search.
         foundList.Close()
         foundList.Dispose()
-        DBTier.seekMatchFalg = 0
+        DBTier.seekMatchFlag = 0
         ' If both boxes are empty, Enter opens nothing, and the earlier result window is already
         ' closed.
         If e.KeyChar = Chr(13) Then
@@ -256,7 +255,7 @@ PageFailed:
             End If
 
             ' The search text goes through the shared fields seekVerse and seekVersePY. These and
-            ' the seekMatchFalg reset are set before foundList is shown.
+            ' the seekMatchFlag reset are set before foundList is shown.
             DBTier.seekVerse = txtCW.Text
             DBTier.seekVersePY = txtPY.Text
             foundList.Show()
@@ -273,7 +272,7 @@ PageFailed:
         'purpose: collect user seeking  words in Verse
         foundList.Close()
         foundList.Dispose()
-        DBTier.seekMatchFalg = 0
+        DBTier.seekMatchFlag = 0
         If e.KeyChar = Chr(13) Then
             If txtCW.Text = "" And txtPY.Text = "" Then
                 Exit Sub
@@ -291,7 +290,7 @@ PageFailed:
         'purpose: collect user seeking  words in Verse
         foundList.Close()
         foundList.Dispose()
-        DBTier.seekMatchFalg = 0
+        DBTier.seekMatchFlag = 0
         If txtCW.Text = "" And txtPY.Text = "" Then
             Exit Sub
         End If

@@ -35,12 +35,12 @@ Partial Public Class Browser
         Dim PosOfCommaChinese As Integer, startspace As Integer, lastSpace As Integer
         Dim PosOfSpace() As Integer, PosOfCharLeft() As Integer
         Dim PosOfPeriod As Integer
-        Dim PyArray00() As String, txtKJV() As String
+        Dim PyArray00() As String, cuvChars() As String
         Dim numChar As Integer, maxLine As Integer
         Dim spaceStr As String
         Dim aChar As String
         Dim sqlStr As String
-        Dim cnstrKJV As String
+        Dim cuvText As String
         Dim cnstrPY As String
         Dim htmTable7 As String
         Dim htmTable85 As String
@@ -56,7 +56,7 @@ Partial Public Class Browser
         Dim htmTable5A As String
         Dim htmTable6A As String
         Dim htmTable1A As String
-        Dim Encord As Encoding = System.Text.Encoding.Unicode
+        Dim enc As Encoding = System.Text.Encoding.Unicode
         ' A failing statement ends the page: the file and the connection are closed, the error is
         ' shown and the browser keeps the page it had.
         On Error GoTo PageFailed
@@ -122,7 +122,7 @@ Partial Public Class Browser
             numChar = 0
             cnstrPY = rdr.GetString(2)
             ' Index 0 is a sentinel. PosOfSpace(0) = 0 makes the first token start at position 1,
-            ' and PyArray00 is 1-based so that PyArray00(n) pairs with txtKJV(n).
+            ' and PyArray00 is 1-based so that PyArray00(n) pairs with cuvChars(n).
             ReDim Preserve PosOfSpace(0)
             PosOfSpace(0) = 0
             ReDim Preserve PyArray00(0)
@@ -153,24 +153,24 @@ Partial Public Class Browser
                 End If
             Loop
 
-            cnstrKJV = rdr.GetString(1)
+            cuvText = rdr.GetString(1)
             ReDim Preserve PosOfCharLeft(0)
             PosOfCharLeft(0) = 0
-            ReDim Preserve txtKJV(0)
-            txtKJV(0) = ""
-            maxLine = Len(cnstrKJV)
+            ReDim Preserve cuvChars(0)
+            cuvChars(0) = ""
+            maxLine = Len(cuvText)
 
             ' Copies the verse text into a 1-based array, one character per slot, so character n
             ' lines up with pinyin token n.
             For ii = 1 To maxLine
-                ReDim Preserve txtKJV(ii)
-                txtKJV(ii) = cnstrKJV(ii - 1)
+                ReDim Preserve cuvChars(ii)
+                cuvChars(ii) = cuvText(ii - 1)
             Next
 
             ' Insert a comma into the pinyin where a 、 has none
             stringVerseNum = "、"
             For ii = 1 To maxLine
-                If txtKJV(ii) = stringVerseNum Then
+                If cuvChars(ii) = stringVerseNum Then
                     If PyArray00(ii) = "," Then
                     ElseIf PyArray00(ii) = "." Then
                     Else
@@ -208,7 +208,7 @@ Partial Public Class Browser
             ' 1-based number of the verse about to be printed to enPyNumPosNg and stops checking
             ' this verse. t is not reset, so the list grows across verses.
             For iii = 1 To maxLine
-                If txtKJV(iii) = "〔" Then
+                If cuvChars(iii) = "〔" Then
                     aChar = "("
                     startspace = InStr(1, PyArray00(iii), aChar, CompareMethod.Text)
                     If startspace = 0 Then
@@ -217,7 +217,7 @@ Partial Public Class Browser
                         enPyNumPosNg(t) = stringNum + 1
                         Exit For
                     End If
-                ElseIf txtKJV(iii) = "〕" Then
+                ElseIf cuvChars(iii) = "〕" Then
                     aChar = ")"
                     lastSpace = InStr(1, PyArray00(iii), aChar, CompareMethod.Text)
                     If lastSpace = 0 Then
@@ -227,7 +227,7 @@ Partial Public Class Browser
                         Exit For
                     End If
 
-                ElseIf txtKJV(iii) = "、" Then
+                ElseIf cuvChars(iii) = "、" Then
 
                     aChar = ","
                     PosOfCommaChinese = InStr(1, PyArray00(iii), aChar, CompareMethod.Text)
@@ -239,7 +239,7 @@ Partial Public Class Browser
                         enPyNumPosNg(t) = stringNum + 1
                         Exit For
                     End If
-                ElseIf txtKJV(iii) = "。" Then
+                ElseIf cuvChars(iii) = "。" Then
 
                     aChar = ","
                     PosOfCommaChinese = InStr(1, PyArray00(iii), aChar, CompareMethod.Text)
@@ -251,7 +251,7 @@ Partial Public Class Browser
                         enPyNumPosNg(t) = stringNum + 1
                         Exit For
                     End If
-                ElseIf txtKJV(iii) = "‧" Then
+                ElseIf cuvChars(iii) = "‧" Then
 
                     aChar = ","
                     PosOfCommaChinese = InStr(1, PyArray00(iii), aChar, CompareMethod.Text)
@@ -338,7 +338,7 @@ Partial Public Class Browser
                 stringNum = stringNum + 1
                 textOneLine = htmTable7A & stringNum & htmTable85
                 PrintLine(1, textOneLine)
-                bytes = Encord.GetBytes(cnstrKJV)
+                bytes = enc.GetBytes(cuvText)
                 For ii = 0 To maxLine * 2 - 1 Step 2
                     ' Encoding.Unicode is UTF-16 little-endian, so each character takes two bytes,
                     ' low byte first, and high*256+low rebuilds the code unit. For 神 the bytes are
@@ -385,7 +385,7 @@ Partial Public Class Browser
                 stringNum = stringNum + 1
                 textOneLine = htmTable7A & stringNum & htmTable85
                 PrintLine(1, textOneLine)
-                bytes2 = Encord.GetBytes(cnstrKJV)
+                bytes2 = enc.GetBytes(cuvText)
                 For ii = 0 To (textNumber - 1) * 2 - 1 Step 2
                     unicode = bytes2(ii + 1) * 256 + bytes2(ii)
                     textOneLine = htmTable7A & htmTable6A & "&#" & unicode & ";" & htmTable6AA & htmTable85
@@ -435,7 +435,7 @@ Partial Public Class Browser
                         ' A blank cell stands where the first row had the verse number, keeping
                         ' each character under its pinyin.
                         PrintLine(1, htmTable1A)
-                        bytes4 = Encord.GetBytes(cnstrKJV)
+                        bytes4 = enc.GetBytes(cuvText)
                         ' Byte offsets are twice the 0-based character index. For nn = 1 the row
                         ' starts at byte 58, which is character 29 (the 30th), and ends at byte
                         ' 117, so it pairs with pinyin tokens 30 to 59.
@@ -483,7 +483,7 @@ Partial Public Class Browser
                     textOneLine = htmTable6
                     PrintLine(1, textOneLine)
                     PrintLine(1, htmTable1A)
-                    bytes3 = Encord.GetBytes(cnstrKJV)
+                    bytes3 = enc.GetBytes(cuvText)
                     For ii = (textNumber * i - 1) * 2 To maxLine * 2 - 1 Step 2
                         unicode = bytes3(ii + 1) * 256 + bytes3(ii)
                         textOneLine = htmTable7A & htmTable6A & "&#" & unicode & ";" & htmTable6AA & htmTable85
@@ -526,7 +526,7 @@ Partial Public Class Browser
                     textOneLine = htmTable6
                     PrintLine(1, textOneLine)
                     PrintLine(1, htmTable1A)
-                    bytes5 = Encord.GetBytes(cnstrKJV)
+                    bytes5 = enc.GetBytes(cuvText)
                     For ii = (textNumber - 1) * 2 To maxLine * 2 - 1 Step 2
                         unicode = bytes5(ii + 1) * 256 + bytes5(ii)
                         textOneLine = htmTable7A & htmTable6A & "&#" & unicode & ";" & htmTable6AA & htmTable85

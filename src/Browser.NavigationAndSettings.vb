@@ -298,7 +298,7 @@ Partial Public Class Browser
         lvwKJVCUVpy.Hide()
         Me.WebBrowser1.Url = New System.Uri("http://www.scripturereader.example/KJVpyTTSBible/index.htm")
     End Sub
-    Private Sub tsbGospel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbContactUs.Click
+    Private Sub tsbContactUs_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles tsbContactUs.Click
         ' FileName is replaced below, so the shell opens the mailto link with whatever mail
         ' handler is registered, not necessarily Outlook.
         Dim startInfo As New System.Diagnostics.ProcessStartInfo("Outlook.exe")

@@ -12,9 +12,9 @@ Public Class DBTier
     Public Shared connectionString As String
     Public Shared pyOnOffFlag As Integer = 0 '1 = i click button on/off 'Pin Yin'
     Public Shared cwOnOffFlag As Integer = 0 '1 = i click button on/off 'Chinese Words'
-    Public Shared KJVOnOffFlag As Integer = 1 '1 = i click button on/off 'Simplified Chinese'
-    Public Shared CUVOnOffFlag As Integer = 0 '1 = i click button on/off 'Traditional Chinese'
-    Public Shared PaPYOnOffFlag As Integer = 0 '1 = i click button on/off 'Cantonese'
+    Public Shared KJVOnOffFlag As Integer = 1 '1 = i click button on/off 'KJV'
+    Public Shared CUVOnOffFlag As Integer = 0 '1 = i click button on/off 'KJV & CUV'
+    Public Shared PaPYOnOffFlag As Integer = 0 '1 = i click button on/off 'KJV & PinYin'
 
     Public Shared xmlPath As String
     Public Shared xmlBMPath As String
@@ -53,7 +53,7 @@ Public Class DBTier
     Public Shared endSpeechFlag As Integer
     Public Shared pauseFlag As Integer
 
-    Public Shared seekMatchFalg As Integer
+    Public Shared seekMatchFlag As Integer
     Public Shared replacedFlag As Integer
 
     Public Shared cTTSEngineFlag As Integer 'TTS Engine Flag
@@ -228,23 +228,23 @@ Public Class DBTier
     End Sub
 
     ''' <summary>
-    ''' Deletes the row whose integer key is passed as inProductID.
+    ''' Deletes the row whose integer key, the ID column, is passed as inID.
     ''' </summary>
-    Public Sub VersesDeleteItem(ByVal ProductID As Integer)
+    Public Sub VersesDeleteItem(ByVal ID As Integer)
 
         Dim dbcmdDeleteVerse As New OleDb.OleDbCommand
         Dim dbConnection As OleDb.OleDbConnection
-        Dim parmProductID As New OleDb.OleDbParameter
+        Dim parmID As New OleDb.OleDbParameter
 
         dbConnection = New OleDb.OleDbConnection(connectionString)
         dbcmdDeleteVerse.Connection = dbConnection
 
-        With parmProductID
-            .ParameterName = "inProductID"
+        With parmID
+            .ParameterName = "inID"
             .OleDbType = OleDb.OleDbType.Integer
-            .Value = ProductID
+            .Value = ID
         End With
-        dbcmdDeleteVerse.Parameters.Add(parmProductID)
+        dbcmdDeleteVerse.Parameters.Add(parmID)
 
         dbcmdDeleteVerse.CommandText = "EXECUTE procVersesDeleteItem"
 
