@@ -249,7 +249,7 @@ PageFailed:
         DBTier.seekMatchFlag = 0
         ' If both boxes are empty, Enter opens nothing, and the earlier result window is already
         ' closed.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Return) Then
             If txtCW.Text = "" And txtPY.Text = "" Then
                 Exit Sub
             End If
@@ -273,7 +273,7 @@ PageFailed:
         foundList.Close()
         foundList.Dispose()
         DBTier.seekMatchFlag = 0
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Return) Then
             If txtCW.Text = "" And txtPY.Text = "" Then
                 Exit Sub
             End If

@@ -18,7 +18,7 @@ Partial Public Class Browser
     Friend WithEvents TSButton45 As System.Windows.Forms.ToolStripButton
 
     ''' <summary>
-    ''' Dictions ChapterNr click events
+    ''' Shows the chapter typed in ChapterNr of book 31, which has one chapter.
     ''' </summary>
     Public Sub TSButton31_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles TSButton31.Click
 

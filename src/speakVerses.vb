@@ -250,7 +250,7 @@ Public Class speakVerses
     ''' </summary>
     Private Sub txtTo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtTo.KeyPress
         btnPlay.Enabled = True
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Return) Then
             If Not IsNumeric(txtTo.Text) Then
                 txtTo.Text = maxVerse
             End If
@@ -284,7 +284,7 @@ Public Class speakVerses
         Dim tmpStartVNbr2 As String
         Dim startVNbr As Integer
         tmpStartVNbr2 = ""
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = Chr(Keys.Return) Then
             If Not IsNumeric(txtFrom.Text) Then
                 txtFrom.Text = "1"
             End If
